@@ -1,0 +1,10 @@
+Public Class fSSChooseLeague
+
+    Private Sub cmdOk_Click(sender As Object, e As EventArgs) Handles cmdOk.Click
+        If Len(cboLeague.Text) > 0 Then Me.Tag = "OK"
+        ' Hidden rather than closed, so the caller can read Tag afterwards.
+        Me.Hide()
+    End Sub
+
+
+End Class

@@ -1,0 +1,55 @@
+Partial Class fSuperSnooper
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents panGK1 As Panel
+    Friend WithEvents labGKLastSeen1 As Label
+    Friend WithEvents labGKUpdate1 As Label
+    Friend WithEvents labGKNo1 As Label
+    Friend WithEvents panGK2 As Panel
+    Friend WithEvents labGKLastSeen2 As Label
+    Friend WithEvents labGKUpdate2 As Label
+    Friend WithEvents labGKNo2 As Label
+    Friend WithEvents panGK3 As Panel
+    Friend WithEvents labGKLastSeen3 As Label
+    Friend WithEvents labGKUpdate3 As Label
+    Friend WithEvents labGKNo3 As Label
+    Friend WithEvents panGK4 As Panel
+    Friend WithEvents labGKLastSeen4 As Label
+    Friend WithEvents labGKUpdate4 As Label
+    Friend WithEvents labGKNo4 As Label
+    Friend WithEvents panGK5 As Panel
+    Friend WithEvents labGKLastSeen5 As Label
+    Friend WithEvents labGKUpdate5 As Label
+    Friend WithEvents labGKNo5 As Label
+    Friend WithEvents picForwardGK As PictureBox
+    Friend WithEvents picBackGK As PictureBox
+    Friend WithEvents labGoalkeepers As Label
+    Friend WithEvents labDefenders As Label
+    Friend WithEvents picBackDF As PictureBox
+    Friend WithEvents picForwardDF As PictureBox
+    Friend WithEvents panDF5 As Panel
+    Friend WithEvents labDFLastSeen5 As Label
+    Friend WithEvents labDFUpdate5 As Label
+    Friend WithEvents labDFNo5 As Label
+    Friend WithEvents panDF4 As Panel
+    Friend WithEvents labDFUpdate4 As Label
+    Friend WithEvents labDFNo4 As Label
+    Friend WithEvents panDF3 As Panel
+    Friend WithEvents labDFLastSeen3 As Label
+    Friend WithEvents labDFUpdate3 As Label
+    Friend WithEvents labDFNo3 As Label
+    Friend WithEvents panDF2 As Panel
+    Friend WithEvents labDFLastSeen2 As Label
+    Friend WithEvents labDFUpdate2 As Label
+    Friend WithEvents labDFNo2 As Label
+    Friend WithEvents labMidfielders As Label
+    Friend WithEvents picBackMF As PictureBox
+    Friend WithEvents picForwardMF As PictureBox
+    Friend WithEvents panMF5 As Panel
+    Friend WithEvents labMFLastSeen5 As Label
+    Friend WithEvents labMFUpdate5 As Label
+    Friend WithEvents labMFNo5 As Label
+    Friend WithEvents panMF4 As Panel
+    Friend WithEvents labMFLastSeen4 As Label
+    Friend WithEvents labMFUpdate4 As Label
+End Class

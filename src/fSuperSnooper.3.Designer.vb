@@ -1,0 +1,54 @@
+Partial Class fSuperSnooper
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents labMFNo4 As Label
+    Friend WithEvents panMF3 As Panel
+    Friend WithEvents labMFLastSeen3 As Label
+    Friend WithEvents labMFUpdate3 As Label
+    Friend WithEvents labMFNo3 As Label
+    Friend WithEvents panMF2 As Panel
+    Friend WithEvents labMFLastSeen2 As Label
+    Friend WithEvents labMFUpdate2 As Label
+    Friend WithEvents labMFNo2 As Label
+    Friend WithEvents panMF1 As Panel
+    Friend WithEvents labMFLastSeen1 As Label
+    Friend WithEvents labMFUpdate1 As Label
+    Friend WithEvents labMFNo1 As Label
+    Friend WithEvents labForwards As Label
+    Friend WithEvents picBackFW As PictureBox
+    Friend WithEvents picForwardFW As PictureBox
+    Friend WithEvents panFW5 As Panel
+    Friend WithEvents labFWLastSeen5 As Label
+    Friend WithEvents labFWUpdate5 As Label
+    Friend WithEvents labFWNo5 As Label
+    Friend WithEvents panFW4 As Panel
+    Friend WithEvents labFWLastSeen4 As Label
+    Friend WithEvents labFWUpdate4 As Label
+    Friend WithEvents labFWNo4 As Label
+    Friend WithEvents panFW3 As Panel
+    Friend WithEvents labFWLastSeen3 As Label
+    Friend WithEvents labFWUpdate3 As Label
+    Friend WithEvents labFWNo3 As Label
+    Friend WithEvents panFW2 As Panel
+    Friend WithEvents labFWLastSeen2 As Label
+    Friend WithEvents labFWUpdate2 As Label
+    Friend WithEvents labFWNo2 As Label
+    Friend WithEvents panFW1 As Panel
+    Friend WithEvents labFWLastSeen1 As Label
+    Friend WithEvents labFWUpdate1 As Label
+    Friend WithEvents labFWNo1 As Label
+    Friend WithEvents cboTeam As ComboBox
+    Friend WithEvents cmdOK As Button
+    Friend WithEvents labSelectTeam As Label
+    Friend WithEvents picSuperSnooper As PictureBox
+    Friend WithEvents labGKPlayer1 As Label
+    Friend WithEvents labGKPlayer2 As Label
+    Friend WithEvents labGKPlayer3 As Label
+    Friend WithEvents labGKPlayer4 As Label
+    Friend WithEvents labGKPlayer5 As Label
+    Friend WithEvents labDFPlayer5 As Label
+    Friend WithEvents labDFPlayer4 As Label
+    Friend WithEvents labDFLastSeen4 As Label
+    Friend WithEvents labDFPlayer3 As Label
+    Friend WithEvents labDFPlayer2 As Label
+End Class
