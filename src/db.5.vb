@@ -1,7 +1,6 @@
 Option Compare Text
 
 Imports System.Data.SQLite
-Imports System.Windows.Forms.DataVisualization.Charting
 Imports System.IO
 Imports System.IO.Compression
 

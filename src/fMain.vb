@@ -904,7 +904,7 @@ Public Class fMain
             End If
             sFile = .FileName
         End With
-        If IO.lIoUnzip(sFile) Then lFileLoaded = True
+        If UnzipLeagueFile(sFile) Then lFileLoaded = True
         ' The parse is only started if no earlier one is still running.
         If Not BackgroundWorker1.IsBusy Then
             lSuperSnooperLoaded = False
@@ -940,7 +940,7 @@ Public Class fMain
                 End If
                 sFile = .FileName
             End With
-            If IO.lIoUnzip(sFile) Then
+            If UnzipLeagueFile(sFile) Then
                 lFileLoaded = True
                 lShowDate = True
                 If Not BackgroundWorker1.IsBusy Then
@@ -967,7 +967,7 @@ Public Class fMain
             Exit Sub
         End If
         Dim oFiles As New fFiles
-        If IO.lIoGetTextFiles(oFiles) Then
+        If lIoGetTextFiles(oFiles) Then
             oFiles.ShowDialog()
         End If
         oFiles.Close()
