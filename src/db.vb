@@ -27,7 +27,7 @@ Partial Module db
         End If
         ' Path.Combine is given a single argument and returns it unchanged, so the "\" in the
         ' concatenation is the only separator.
-        sDbFile = Path.Combine(sDBFileLocation & "\Showmatch2.db")
+        sDbFile = Path.Combine(sDBFileLocation & "\ShowMatch2.db")
         sConnectionString = "Data Source=" & sDbFile & ";Version=3;"
 
         ' The default connection from the declaration is replaced here; it is not opened until the

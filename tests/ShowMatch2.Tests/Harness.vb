@@ -1,0 +1,118 @@
+Imports System.IO.Compression
+Imports System.Reflection
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' What the tests share: a scratch home folder for each test, made zips, and a timer that answers
+''' the modal dialogs and message boxes the program opens, so that no test blocks.
+''' </summary>
+Friend Module Harness
+    Friend ReadOnly aMessages As New List(Of String)
+    Friend sMsgBoxAnswer As String = "OK"
+    Private ReadOnly aAnswers As New List(Of Func(Of Form, Boolean))
+    <ThreadStatic> Private oTimer As Timer
+    Private lBusy As Boolean
+
+    ''' <summary>Starts each test in an empty home folder with the database open in it.</summary>
+    Friend Function NewHome(Optional lOpenDatabase As Boolean = True) As String
+        Dim sHome As String = Path.Combine(Path.GetTempPath(), "sm2-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(sHome)
+        Environment.SetEnvironmentVariable("HOME", sHome)
+        aMessages.Clear()
+        aAnswers.Clear()
+        sMsgBoxAnswer = "OK"
+        Global.ShowMatch2.My.MySettings.Default.sDbFileLocation = ""
+        sProgTitle = "ShowMatch2"
+        sDBFileLocation = Path.Combine(sHome, sProgTitle)
+        Directory.CreateDirectory(sDBFileLocation)
+        StartAnswering()
+        If lOpenDatabase Then
+            dbClose()
+            lStatsAvailable = dbCreate()
+            lSuperSnooperAvailable = DbSSInitialise()
+        End If
+        Return sHome
+    End Function
+
+    ''' <summary>The program's main window, loaded once as the program loads it, then hidden.</summary>
+    Friend Function MainForm() As fMain
+        Dim oMain As fMain = Global.ShowMatch2.My.MyProject.Forms.fMain
+        oMain.Show()
+        oMain.Hide()
+        Return oMain
+    End Function
+
+    ''' <summary>Zips the named files of tests/data (the Display file dated dtDisplay) as sZipName.</summary>
+    Friend Function MakeZip(sZipName As String, dtDisplay As Date, ParamArray aFiles() As String) As String
+        Dim sDir As String = Path.Combine(Path.GetTempPath(), "sm2-zip-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(sDir)
+        For Each sFile As String In aFiles
+            File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data", sFile), Path.Combine(sDir, sFile))
+            If sFile.StartsWith("Display") Then File.SetLastWriteTime(Path.Combine(sDir, sFile), dtDisplay)
+        Next
+        Dim sZip As String = Path.Combine(Path.GetTempPath(), "sm2-" & Guid.NewGuid().ToString("N"), sZipName)
+        Directory.CreateDirectory(Path.GetDirectoryName(sZip))
+        ZipFile.CreateFromDirectory(sDir, sZip)
+        Return sZip
+    End Function
+
+    ''' <summary>The next open dialog of type T is handed to oAction, once.</summary>
+    Friend Sub Answer(Of T As Form)(oAction As Action(Of T))
+        aAnswers.Add(Function(oForm As Form)
+                         If Not TypeOf oForm Is T Then Return False
+                         oAction(CType(oForm, T))
+                         Return True
+                     End Function)
+    End Sub
+
+    Friend Sub ClickOn(oControl As Control)
+        CallPrivate(oControl, "OnClick", EventArgs.Empty)
+    End Sub
+
+    Friend Function CallPrivate(oTarget As Object, sName As String, ParamArray aArgs() As Object) As Object
+        Dim oType As Type = oTarget.GetType()
+        Do Until oType.GetMethod(sName, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.DeclaredOnly) IsNot Nothing
+            oType = oType.BaseType
+        Loop
+        Return oType.GetMethod(sName, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.DeclaredOnly).Invoke(oTarget, aArgs)
+    End Function
+
+    Private Sub StartAnswering()
+        If oTimer IsNot Nothing Then Exit Sub
+        oTimer = New Timer With {.Interval = 50}
+        AddHandler oTimer.Tick, AddressOf AnswerOpenDialogs
+        oTimer.Start()
+    End Sub
+
+    Private Sub AnswerOpenDialogs(sender As Object, e As EventArgs)
+        If lBusy Then Exit Sub
+        lBusy = True
+        Try
+            For Each oForm As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                If Not oForm.Visible OrElse Not oForm.Modal Then Continue For
+                If oForm.GetType().Name = "MessageBoxForm" Then
+                    aMessages.Add(oForm.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(oForm))
+                    Dim aButtons = oForm.Controls.OfType(Of Button)().ToList()
+                    Dim oButton = aButtons.FirstOrDefault(Function(b) b.Text.Replace("&", "") = sMsgBoxAnswer)
+                    If oButton Is Nothing Then oButton = aButtons.First()
+                    oButton.PerformClick()
+                Else
+                    For i As Integer = 0 To aAnswers.Count - 1
+                        Try
+                            If Not aAnswers(i)(oForm) Then Continue For
+                        Catch ex As Exception
+                            ' A failed answer is kept for the test to see, and its dialog closed.
+                            aMessages.Add("answer failed: " & ex.ToString())
+                            oForm.Hide()
+                        End Try
+                        aAnswers.RemoveAt(i)
+                        Exit For
+                    Next
+                End If
+            Next
+        Finally
+            lBusy = False
+        End Try
+    End Sub
+End Module

@@ -1,0 +1,118 @@
+Imports System.Data.SQLite
+Imports System.Reflection
+
+''' <summary>The main window's jobs: start, load, watch, files and settings.</summary>
+Public Class MainTests
+    Private ReadOnly aSession07() As String = {"Display.BRU", "table.cmp", "ascii07.txt", "trans07.txt", "aucres07.txt"}
+
+    Friend Shared Function Query(sSql As String) As List(Of Object())
+        Dim oCon As SQLiteConnection = GetType(db).GetField("sqlCon", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
+        Dim aRows As New List(Of Object())
+        Using oCmd As SQLiteCommand = oCon.CreateCommand()
+            oCmd.CommandText = sSql
+            Using oReader = oCmd.ExecuteReader()
+                While oReader.Read()
+                    Dim aRow(oReader.FieldCount - 1) As Object
+                    oReader.GetValues(aRow)
+                    aRows.Add(aRow)
+                End While
+            End Using
+        End Using
+        Return aRows
+    End Function
+
+    ''' <summary>Unzips a made session and runs the display parse, watching all matches.</summary>
+    Friend Shared Sub LoadSession(sZip As String)
+        Assert.True(UnzipLeagueFile(sZip))
+        Answer(Of fLoad)(Sub(f)
+                             f.Tag = "All Matches"
+                             f.Hide()
+                         End Sub)
+        Assert.True(LIoOpenDisplay(False))
+    End Sub
+
+    <Fact>
+    Public Sub Start_CreatesTheDatabaseAndItsTables()
+        NewHome(False)
+        Dim oMain As New fMain
+        oMain.Show()
+        oMain.Hide()
+        Assert.True(lStatsAvailable)
+        Assert.True(File.Exists(Path.Combine(sDBFileLocation, "ShowMatch2.db")))
+        Dim aTables = Query("SELECT name FROM sqlite_master WHERE type = 'table'").Select(Function(r) CStr(r(0))).ToList()
+        Assert.Contains("TeamStats", aTables)
+        Assert.Contains("Events", aTables)
+        Assert.Contains("Players", aTables)
+    End Sub
+
+    <Fact>
+    Public Sub Load_ParsesTheMatchesAndStoresTeamStats()
+        NewHome()
+        LoadSession(MakeZip("shomes07.zip", #2026-03-02#, aSession07))
+        Assert.Equal("BRU", sLeagueKey)
+        Assert.Equal(7, iSessionNo)
+        Assert.Equal(2, matches.Count)
+        Assert.Equal("ROVERS", Trim(matches(0).sHomeTeam))
+        Assert.Equal({0, 1}, aMatchesToWatch)
+        Dim aRows = Query("SELECT TeamName, GoalsFor FROM TeamStats WHERE League = 'BRU' AND SessionNo = 7 ORDER BY TeamName")
+        Assert.Equal(4, aRows.Count)
+        Assert.Equal({"ATHLETIC", "CITY", "ROVERS", "UNITED"}, aRows.Select(Function(r) Trim(CStr(r(0)))).ToArray())
+        Assert.Equal({0L, 0L, 1L, 0L}, aRows.Select(Function(r) CLng(r(1))).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub Watch_ReplaysTheMatchToItsFinalScore()
+        NewHome()
+        LoadSession(MakeZip("shomes07.zip", #2026-03-02#, aSession07))
+        Global.ShowMatch2.My.MySettings.Default.iPenaltyDelay = 1
+        Dim oMain As fMain = MainForm()
+        For Each sDelay As String In {"iLongDelay", "iShortDelay"}
+            GetType(fMain).GetField(sDelay, BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(oMain, 1)
+        Next
+        CallPrivate(oMain, "lWatchThisMatch", 0)
+        Assert.Equal("ROVERS 1 : 0 UNITED", oMain.labScore.Text)
+        Assert.Equal("J.SMITH (23)", oMain.labHomeScorers.Text)
+        Assert.Equal("", oMain.labAwayScorers.Text)
+        Assert.Contains("P.BROWN", oMain.labAwayBooking.Text)
+        Assert.Contains("T.GREEN", oMain.labHomeInjured.Text)
+        Assert.False(lWatchingMatch)
+    End Sub
+
+    <Fact>
+    Public Sub Files_ShowATabPerFileAndTheLeagueTable()
+        NewHome()
+        LoadSession(MakeZip("shomes07.zip", #2026-03-02#, aSession07.Concat({"repsquad.txt"}).ToArray()))
+        Dim oFiles As New fFiles
+        Assert.True(lIoGetTextFiles(oFiles))
+        Assert.True(oFiles.tabTable.Enabled)
+        Assert.True(oFiles.tabResults.Enabled)
+        Assert.True(oFiles.tabShowmatch.Enabled)
+        Assert.False(oFiles.tabExpired.Enabled)
+        Assert.Contains("REPSQUAD", oFiles.TabControl1.TabPages.Cast(Of TabPage)().Select(Function(t) t.Text))
+        Assert.Contains("   DIVISION 1      PL WN DR LS GF GA", oFiles.txtTable.Text)
+        Assert.Contains(" 1 ROVERS           7  3  1  0  9  3    2  1  0  6  2   19   10", oFiles.txtTable.Text)
+        Assert.Contains("   DIVISION 2", oFiles.txtTable.Text)
+        oFiles.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Settings_OkKeepsTeamsLinesAndWeekendMode()
+        NewHome()
+        MainForm()
+        aMyTeams = {"ROVERS"}
+        iNoLines = 5
+        lWeekendMode = False
+        Answer(Of fOptions)(Sub(f)
+                                Assert.Equal("5", f.cboDisplayLines.Text)
+                                f.lstTeams.Items.Add("CITY")
+                                f.cboDisplayLines.SelectedIndex = f.cboDisplayLines.FindString("7")
+                                f.chkWeekendMode.Checked = True
+                                ClickOn(f.btnOK)
+                            End Sub)
+        ClickOn(MainForm().picSettings)
+        Assert.Equal({"CITY", "ROVERS"}, aMyTeams)
+        Assert.Equal(7, iNoLines)
+        Assert.True(lWeekendMode)
+        Assert.True(Global.ShowMatch2.My.MySettings.Default.lWeekendMode)
+    End Sub
+End Class
