@@ -428,7 +428,7 @@ Partial Module db
         sLeagueID = sLeagueKey & Format(iSeasonNo, "00") & Format(iSessionNo, "00")
         sSql = "INSERT INTO Dates (LeagueID, League,  Season, Session, CreatedDate ) " &
             "VALUES (@LeagueID, @League, " & Str(iSeasonNo) & ", " & Str(iSessionNo) &
-            ", '" & Format(dtDisplay, "dd/MM/yy") & "');"
+            ", '" & Format(dtDisplay, "yyyy-MM-dd") & "');"
         Try
             cmdDb = sqlCon.CreateCommand()
             cmdDb.CommandText = sSql

@@ -904,7 +904,10 @@ Public Class fMain
             End If
             sFile = .FileName
         End With
-        If UnzipLeagueFile(sFile) Then lFileLoaded = True
+        If UnzipLeagueFile(sFile) Then
+            lFileLoaded = True
+            If lStatsAvailable Then RecordSeason()
+        End If
         ' The parse is only started if no earlier one is still running.
         If Not BackgroundWorker1.IsBusy Then
             lSuperSnooperLoaded = False
@@ -918,6 +921,35 @@ Public Class fMain
             FuncTogglePlayControls(picPause, picPlay, picSkip, picStop, picFaster, picSlower, "Waiting")
             FuncToggleMainControls(picLoad, picSelect, picFiles, picStats, picSettings, picSuperSnooper, "Loaded")
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Works out the season of the session just unzipped from the date of its Display file, asks
+    ''' for it where it cannot (and the option allows), then records the league, season and session
+    ''' in Dates, which the league list of Stats and SuperSnooper reads.
+    ''' </summary>
+    Private Sub RecordSeason()
+        Dim sDir As String = System.IO.Path.Combine(My.Computer.FileSystem.SpecialDirectories.MyDocuments, sProgTitle)
+        Dim sDisplayFile As String = Dir(sDir & "\Display.*", FileAttribute.Normal)
+        iSeasonNo = iDBGetSeason(FileDateTime(System.IO.Path.Combine(sDir, sDisplayFile)))
+        If iSeasonNo = 0 And lSuperSnooperQuestions Then
+            Dim oGetSeason As New fSSGetSeason
+            With oGetSeason
+                ' The session box is only asked for when the zip's name did not give it.
+                .txtSession.Visible = (iSessionNo = 0)
+                .labSession.Visible = .txtSession.Visible
+                .ShowDialog()
+                iSeasonNo = Val(.txtSeason.Text)
+                If iSessionNo = 0 Then iSessionNo = Val(.txtSession.Text)
+                If .chkGoAway.Checked Then
+                    lSuperSnooperQuestions = False
+                    My.Settings.lSuperSnooperQuestions = False
+                    My.Settings.Save()
+                End If
+            End With
+            oGetSeason.Close()
+        End If
+        dbSaveSeason(sDir, sDisplayFile)
     End Sub
 
     Private Sub picSelect_Click(sender As Object, e As EventArgs) Handles picSelect.Click
@@ -943,6 +975,7 @@ Public Class fMain
             If UnzipLeagueFile(sFile) Then
                 lFileLoaded = True
                 lShowDate = True
+                If lStatsAvailable Then RecordSeason()
                 If Not BackgroundWorker1.IsBusy Then
                     lSuperSnooperLoaded = False
                     BackgroundWorker1.RunWorkerAsync()

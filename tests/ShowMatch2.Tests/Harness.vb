@@ -14,25 +14,26 @@ Friend Module Harness
     <ThreadStatic> Private oTimer As Timer
     Private lBusy As Boolean
 
-    ''' <summary>Starts each test in an empty home folder with the database open in it.</summary>
+    ''' <summary>
+    ''' Starts each test with a database of its own in a new folder, after the main window has
+    ''' loaded. The working folder stays <Documents>/ShowMatch2, which the test run's settings put
+    ''' in a scratch HOME.
+    ''' </summary>
     Friend Function NewHome(Optional lOpenDatabase As Boolean = True) As String
-        Dim sHome As String = Path.Combine(Path.GetTempPath(), "sm2-" & Guid.NewGuid().ToString("N"))
-        Directory.CreateDirectory(sHome)
-        Environment.SetEnvironmentVariable("HOME", sHome)
         aMessages.Clear()
         aAnswers.Clear()
         sMsgBoxAnswer = "OK"
         Global.ShowMatch2.My.MySettings.Default.sDbFileLocation = ""
-        sProgTitle = "ShowMatch2"
-        sDBFileLocation = Path.Combine(sHome, sProgTitle)
-        Directory.CreateDirectory(sDBFileLocation)
         StartAnswering()
+        MainForm()
+        sDBFileLocation = Path.Combine(Path.GetTempPath(), "sm2-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(sDBFileLocation)
+        dbClose()
         If lOpenDatabase Then
-            dbClose()
             lStatsAvailable = dbCreate()
             lSuperSnooperAvailable = DbSSInitialise()
         End If
-        Return sHome
+        Return sDBFileLocation
     End Function
 
     ''' <summary>The program's main window, loaded once as the program loads it, then hidden.</summary>
@@ -62,6 +63,16 @@ Friend Module Harness
         aAnswers.Add(Function(oForm As Form)
                          If Not TypeOf oForm Is T Then Return False
                          oAction(CType(oForm, T))
+                         Return True
+                     End Function)
+    End Sub
+
+    ''' <summary>The next file dialog gets sFile keyed into its name box, and Open.</summary>
+    Friend Sub ChooseFile(sFile As String)
+        aAnswers.Add(Function(oForm As Form)
+                         If Not oForm.GetType().Name = "DialogForm" Then Return False
+                         oForm.Controls.OfType(Of ComboBox)().First(Function(c) c.Text = "").Text = sFile
+                         oForm.Controls.OfType(Of Button)().First(Function(b) b.Text = "Open").PerformClick()
                          Return True
                      End Function)
     End Sub

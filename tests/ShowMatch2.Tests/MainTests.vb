@@ -34,6 +34,7 @@ Public Class MainTests
     <Fact>
     Public Sub Start_CreatesTheDatabaseAndItsTables()
         NewHome(False)
+        File.Delete(Path.Combine(My.Computer.FileSystem.SpecialDirectories.MyDocuments, "ShowMatch2", "ShowMatch2.db"))
         Dim oMain As New fMain
         oMain.Show()
         oMain.Hide()
