@@ -133,7 +133,11 @@ Module FileOperations
             ' + 5 = 1 other file.
             iTextBoxes = -1
 
-            sFile = Dir(sPath & "\Ascii*.txt", FileAttribute.Normal)
+            ' The results report is found as SuperSnooper finds it, by its upper-cased name.
+            sFile = Dir(sPath & "\*.txt", FileAttribute.Normal)
+            Do Until Len(sFile) = 0 OrElse Left(UCase(sFile), 5) = "ASCII"
+                sFile = Dir()
+            Loop
             If Len(sFile) > 0 Then
                 iTextBoxes = iTextBoxes - 1
             Else

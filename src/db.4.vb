@@ -436,10 +436,10 @@ Partial Module db
             f = Dir()
         End While
         'then process those that do
-        Dim f1 As String = Dir(sFolder & "\ASCII*.txt", FileAttribute.Normal)
+        Dim f1 As String = Dir(sFolder & "\*.txt", FileAttribute.Normal)
         ' Second pass: ASCII-prefixed files are always parsed after all others.
         While Len(f1) > 0
-            DbSSParseSingleFile(sFolder & "\" & f1)
+            If Left(UCase(f1), 5) = "ASCII" Then DbSSParseSingleFile(sFolder & "\" & f1)
             f1 = Dir()
         End While
     End Sub
