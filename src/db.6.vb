@@ -24,9 +24,11 @@ Partial Module db
 
         ' Pad key out to 15 charaters 
         If Len(sPlayerName) > 15 Then sPlayerName = Left(sPlayerName, 15)
-        ' Unlike the team part, the player name is not uppercased, so the name keeps its case
-        ' inside PlayerID.
+        ' Like the team part, the player name is upper-cased inside PlayerID, as the events'
+        ' keys are; PlayerName keeps the name as given.
         If Len(sPlayerName) < 15 Then sPlayerName = sPlayerName.PadRight(15)
+        Dim sGivenName As String = sPlayerName
+        sPlayerName = UCase(sPlayerName)
 
         ' Check if the player type is a substitute (according to new symbol definitions Versions 14.22)
 
@@ -122,7 +124,7 @@ Partial Module db
                 cCmd.CommandText = sSql
                 cCmd.Parameters.AddWithValue("@PlayerID", sTeamKey & sPlayerName)
                 cCmd.Parameters.AddWithValue("@TeamID", sTeamKey)
-                cCmd.Parameters.AddWithValue("@PlayerName", sPlayerName)
+                cCmd.Parameters.AddWithValue("@PlayerName", sGivenName)
                 cCmd.Parameters.AddWithValue("@PlayerType", If(sPlayertype, ""))
                 cCmd.Parameters.AddWithValue("@PlayerCategory", If(sPlayerCategory, ""))
                 dr = cCmd.ExecuteReader
@@ -161,6 +163,8 @@ Partial Module db
         ' Pad key out to 15 charaters 
         If Len(sPlayerName) > 15 Then sPlayerName = Left(sPlayerName, 15)
         If Len(sPlayerName) < 15 Then sPlayerName = sPlayerName.PadRight(15)
+        Dim sGivenName As String = sPlayerName
+        sPlayerName = UCase(sPlayerName)
 
         ' Check if the player type is a substitute (according to new symbol definitions Versions 14.22)
 
@@ -342,7 +346,7 @@ Partial Module db
                 cCmd.CommandText = sSql
                 cCmd.Parameters.AddWithValue("@PlayerID", sToTeamKey & sPlayerName)
                 cCmd.Parameters.AddWithValue("@TeamID", sToTeamKey)
-                cCmd.Parameters.AddWithValue("@PlayerName", sPlayerName)
+                cCmd.Parameters.AddWithValue("@PlayerName", sGivenName)
                 cCmd.Parameters.AddWithValue("@PlayerType", If(sPlayertype, ""))
                 cCmd.Parameters.AddWithValue("@PlayerCategory", If(sPlayerCategory, ""))
                 dr = cCmd.ExecuteReader
