@@ -224,8 +224,8 @@ Partial Module db
         oPlayer.sName = CheckSqlString(oPlayer.sName)
         sOldTeam = CheckSqlString(sOldTeam)
         'Checks to see if the player id must be amended
-        sPlayerid = sLeagueKey & oPlayer.sTeam & oPlayer.sName
-        sTeamID = sLeagueKey & oPlayer.sTeam
+        sPlayerid = sLeagueKey & UCase(oPlayer.sTeam & oPlayer.sName)
+        sTeamID = sLeagueKey & UCase(oPlayer.sTeam)
         If oPlayer.sID <> sPlayerid Then
             'Amend Events table first as the PY id is used
             sSql = "UPDATE Events SET PlayerID ='" & sPlayerid & "' WHERE PlayerID = @ID;"
@@ -495,7 +495,7 @@ Partial Module db
         Dim cmdDb As SQLiteCommand
         Dim readerDb As SQLiteDataReader
         Dim sTeamID As String
-        sTeamID = sLeagueKey & sTeam
+        sTeamID = sLeagueKey & UCase(sTeam)
         sTeamID = CheckSqlString(sTeamID)
         sSql = "SELECT Manager, Notes FROM Teams WHERE TeamID = '" & sTeamID & "' LIMIT 1;"
         Try
@@ -519,7 +519,7 @@ Partial Module db
         Dim cmdDb As SQLiteCommand
         Dim readerDb As SQLiteDataReader
         Dim sTeamID As String
-        sTeamID = sLeagueKey & sTeam
+        sTeamID = sLeagueKey & UCase(sTeam)
         sTeamID = CheckSqlString(sTeamID)
         sManager = CheckSqlString(sManager)
         sNotes = CheckSqlString(sNotes)

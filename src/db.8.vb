@@ -149,7 +149,7 @@ Partial Module db
         Dim sTeamID As String
 
         'Add the region and league reference to the input teamname to get the unique identifier
-        sTeamID = sLeagueKey & sTeamName
+        sTeamID = sLeagueKey & UCase(sTeamName)
 
         ' Sanitise the string
         sTeamID = CheckSqlString(sTeamID)
