@@ -177,14 +177,14 @@ Partial Module db
             Exit Sub
         End Try
 
-        ' TeamStats is matched on sLeagueLoaded and the plain team name rather than on the
+        ' TeamStats is matched on sLeagueKey and the unpadded team name rather than on the
         ' combined team ID.
         sSQL = "DELETE from TeamStats WHERE TeamStats.league = @league AND TeamStats.teamname = @teamname"
         Try
             command = sqlCon.CreateCommand
             command.CommandText = sSQL
-            command.Parameters.AddWithValue("@league", sLeagueLoaded)
-            command.Parameters.AddWithValue("@teamname", sTeamName)
+            command.Parameters.AddWithValue("@league", sLeagueKey)
+            command.Parameters.AddWithValue("@teamname", Trim(sTeamName))
             command.ExecuteNonQuery()
         Catch ex As Exception
             MsgBox("An Error occurred whilst trying to delete teamstats for " & sTeamName, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, sProgTitle)
