@@ -470,7 +470,7 @@ Partial Module db
                                     End If
 
                                 Else
-                                    sPlayerName = Left(sLine, iPos - 1)
+                                    sPlayerName = sLine
                                     iPos = InStrRev(sPlayerName, " ", -1, CompareMethod.Text)
                                     If iPos > 0 Then
                                         sNextRecord = Mid(sPlayerName, (iPos + 1))
