@@ -77,10 +77,10 @@ Partial Module db
 
             ' if we've already updated the record then don't do it again!
             If Val(Left(sLastUpdated, 2)) <= Functions.iSeasonNo Then
-                If Val(Mid(sLastUpdated, 3, 2)) <= Functions.iSessionNo Then
+                If Val(Left(sLastUpdated, 2)) < Functions.iSeasonNo Or Val(Mid(sLastUpdated, 3, 2)) <= Functions.iSessionNo Then
                     ' check if records need to be updated for LastSeen
                     If Val(Left(sLastSeen, 2)) <= Functions.iSeasonNo Then
-                        If Val(Mid(sLastSeen, 3, 2)) <= Functions.iSessionNo Then
+                        If Val(Left(sLastSeen, 2)) < Functions.iSeasonNo Or Val(Mid(sLastSeen, 3, 2)) <= Functions.iSessionNo Then
                             sLastSeen = Format(Functions.iSeasonNo, "00") & Format(Functions.iSessionNo, "00")
                         End If
                     End If
@@ -209,10 +209,10 @@ Partial Module db
 
             ' if we've already updated the record then don't do it again!
             If Val(Left(sLastUpdated, 2)) <= Functions.iSeasonNo Then
-                If Val(Mid(sLastUpdated, 3, 2)) <= Functions.iSessionNo Then
+                If Val(Left(sLastUpdated, 2)) < Functions.iSeasonNo Or Val(Mid(sLastUpdated, 3, 2)) <= Functions.iSessionNo Then
                     ' check if records need to be updated for LastSeen
                     If Val(Left(sLastSeen, 2)) <= Functions.iSeasonNo Then
-                        If Val(Mid(sLastSeen, 3, 2)) <= Functions.iSessionNo Then
+                        If Val(Left(sLastSeen, 2)) < Functions.iSeasonNo Or Val(Mid(sLastSeen, 3, 2)) <= Functions.iSessionNo Then
                             sLastSeen = Format(Functions.iSeasonNo, "00") & Format(Functions.iSessionNo, "00")
                         End If
                     End If
@@ -306,10 +306,10 @@ Partial Module db
 
             ' if we've already updated the record then don't do it again!
             If Val(Left(sLastUpdated, 2)) <= Functions.iSeasonNo Then
-                If Val(Mid(sLastUpdated, 3, 2)) <= Functions.iSessionNo Then
+                If Val(Left(sLastUpdated, 2)) < Functions.iSeasonNo Or Val(Mid(sLastUpdated, 3, 2)) <= Functions.iSessionNo Then
                     ' check if records need to be updated for LastSeen
                     If Val(Left(sLastSeen, 2)) <= Functions.iSeasonNo Then
-                        If Val(Mid(sLastSeen, 3, 2)) <= Functions.iSessionNo Then
+                        If Val(Left(sLastSeen, 2)) < Functions.iSeasonNo Or Val(Mid(sLastSeen, 3, 2)) <= Functions.iSessionNo Then
                             sLastSeen = Format(Functions.iSeasonNo, "00") & Format(Functions.iSessionNo, "00")
                         End If
                     End If
