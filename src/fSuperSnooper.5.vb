@@ -359,16 +359,19 @@ Partial Public Class fSuperSnooper
 
         Dim sDetail As String
 
-        With fEditPlayer
-            ' Example: age 24, level 10, type MF, a category other than "---", and starred gives
-            ' "Player manually edited 24/10 MF <category> STAR". When the category is "---", the
-            ' type is left out.
-            sDetail = "Player manually edited " & .cboPlayerAge.Text & "/" & .cboPlayerLevel.Text & " " & IIf(.cboPlayerCategory.Text = "---", "", Trim(.cboPlayerType.Text) & " ") & .cboPlayerCategory.Text & If(.chkStar.Checked, " STAR", "")
-            db.DbSSAddEvent(.cboTeam.Text, .txtPlayerName.Text, sDetail, False)
-            ' Shown at the top of the list with the current season+session code in front, e.g.
-            ' "0703 - ...".
-            Me.lstEvents.Items.Insert(0, Format(iSeasonNo, "00") & Format(iSessionNo, "00") & " - " & sDetail & vbTab)
-        End With
+        ' A cancelled dialog edited nothing, so it records no event.
+        If fEditPlayer.Tag = "OK" Then
+            With fEditPlayer
+                ' Example: age 24, level 10, type MF, a category other than "---", and starred gives
+                ' "Player manually edited 24/10 MF <category> STAR". When the category is "---", the
+                ' type is left out.
+                sDetail = "Player manually edited " & .cboPlayerAge.Text & "/" & .cboPlayerLevel.Text & " " & IIf(.cboPlayerCategory.Text = "---", "", Trim(.cboPlayerType.Text) & " ") & .cboPlayerCategory.Text & If(.chkStar.Checked, " STAR", "")
+                db.DbSSAddEvent(.cboTeam.Text, .txtPlayerName.Text, sDetail, False)
+                ' Shown at the top of the list with the current season+session code in front, e.g.
+                ' "0703 - ...".
+                Me.lstEvents.Items.Insert(0, Format(iSeasonNo, "00") & Format(iSessionNo, "00") & " - " & sDetail & vbTab)
+            End With
+        End If
         fEditPlayer.Close()
         fEditPlayer = Nothing
     End Sub
