@@ -306,9 +306,9 @@ Partial Module db
 
 
     Public Sub dbGetDataCheck()
-        ' Each row's Matches is halved before the per-session total, e.g. rows of 4 and 6 give 2 +
-        ' 3 = 5.
-        Dim sSQL As String = "SELECT SessionNo, SUM (Matches/2) " & _
+        ' Each match adds one to the rows of both its teams, so the session's total is halved, e.g.
+        ' four rows of 1 give 4 / 2 = 2 matches.
+        Dim sSQL As String = "SELECT SessionNo, SUM (Matches)/2 " & _
                                 "FROM TeamStats Where League = @League GROUP BY SessionNo  " & _
                                 "ORDER BY SessionNo asc;"
 
