@@ -878,6 +878,8 @@ Module FileOperations
                     Return (" the Giorgios league")
                 Case "GLA"
                     Return (" the Gladstone league")
+                Case "HOP"
+                    Return (" the Hope league")
                 Case "JAC"
                     Return (" the Jackson league")
                 Case "LIV"
@@ -908,7 +910,7 @@ Module FileOperations
                     Return (" the Stephenson league")
                 Case "VET"
                     Return (" the Veterans league")
-                Case "VOL"
+                Case "VUL"
                     Return (" the Vulcano league")
                 Case "VIR"
                     Return (" the Virtual league")
