@@ -116,16 +116,17 @@ Namespace System.Windows.Forms.DataVisualization.Charting
     End Class
 
     ''' <summary>
-    ''' One point: the text shown for its X value and the Y value that sets the bar's length.
+    ''' One point: the text shown for its X value and the Y value that sets the bar's length. Its
+    ''' fields and the collection's list are public so that tests can read what a chart holds.
     ''' </summary>
-    Friend Class DataPoint
-        Friend sLabel As String
-        Friend dValue As Double
+    Public Class DataPoint
+        Public sLabel As String
+        Public dValue As Double
     End Class
 
     Public Class DataPointCollection
         Friend oSeries As Series
-        Friend lstPoints As New List(Of DataPoint)
+        Public ReadOnly lstPoints As New List(Of DataPoint)
 
         Friend Sub New(oOwner As Series)
             oSeries = oOwner
