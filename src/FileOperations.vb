@@ -882,6 +882,8 @@ Module FileOperations
                     Return (" the Giorgios league")
                 Case "GLA"
                     Return (" the Gladstone league")
+                Case "HOP"
+                    Return (" the Hope league")
                 Case "JAC"
                     Return (" the Jackson league")
                 Case "LIV"
@@ -912,7 +914,7 @@ Module FileOperations
                     Return (" the Stephenson league")
                 Case "VET"
                     Return (" the Veterans league")
-                Case "VOL"
+                Case "VUL"
                     Return (" the Vulcano league")
                 Case "VIR"
                     Return (" the Virtual league")
