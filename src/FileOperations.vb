@@ -116,9 +116,9 @@ Module FileOperations
         fShowResults = New fLoad
         With fShowResults
 
-            If Len(My.Settings.sMyBackground) > 0 Then
+            If Len(My.Settings.sMyNewsroom) > 0 Then
                 Try
-                    If Len(Dir(My.Settings.sMyBackground, FileAttribute.Normal)) > 0 Then
+                    If Len(Dir(My.Settings.sMyNewsroom, FileAttribute.Normal)) > 0 Then
                         fShowResults.BackgroundImage = Image.FromFile(My.Settings.sMyNewsroom)
                         fShowResults.BackgroundImageLayout = ImageLayout.Stretch
                     End If
@@ -187,7 +187,7 @@ Module FileOperations
             If iTextBoxes > 0 Then
                 .labOther.Text = Trim(Str(iTextBoxes)) & " other files"
             Else
-                .picAuction.BackgroundImage = My.Resources.cross_icon
+                .picOther.BackgroundImage = My.Resources.cross_icon
                 .labOther.Text = "0 other files"
             End If
 
@@ -203,6 +203,7 @@ Module FileOperations
                     sBestGame = sMessage
                 End If
             Next
+            .labBestMatch.Text = "Best Match : " & sBestGame
 
             ' lShowStats is ByRef. It stays True only if the caller asked for stats and the
             ' setting allows it, and the caller sees the combined result.

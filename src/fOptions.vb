@@ -433,13 +433,13 @@ Public Class fOptions
                     FileCopy(sSourceFileName, sDestinationFileName)
 
                     MsgBox("File location changed to '" & SelectedPath & "'. I am going to try to reopen database.", MsgBoxStyle.Information, sProgTitle)
+                    ' dbCreate opens the file in sDBFileLocation, so it takes the new folder first.
+                    sDBFileLocation = SelectedPath
                     lStatsAvailable = dbCreate()
                     If lStatsAvailable Then
                         MsgBox("Database file relocated and opened successfully...", MsgBoxStyle.Information, sProgTitle)
-                        ' The label and sDBFileLocation only take the new folder after dbCreate
-                        ' reports success.
+                        ' The label only takes the new folder after dbCreate reports success.
                         labDbFileLocation.Text = SelectedPath
-                        sDBFileLocation = SelectedPath
                     Else
                         MsgBox("An error occurred whilst trying to re-open/recreate the database. Operation failed.", MsgBoxStyle.Exclamation, sProgTitle)
                     End If

@@ -10,9 +10,9 @@ Imports System.Reflection
 Friend Module Harness
     Friend ReadOnly aMessages As New List(Of String)
     Friend sMsgBoxAnswer As String = "OK"
-    Private ReadOnly aAnswers As New List(Of Func(Of Form, Boolean))
+    Private ReadOnly aAnswers As New List(Of KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form)))
+    Private ReadOnly aAnswered As New HashSet(Of Form)
     <ThreadStatic> Private oTimer As Timer
-    Private lBusy As Boolean
 
     ''' <summary>
     ''' Starts each test with a database of its own in a new folder, after the main window has
@@ -60,21 +60,17 @@ Friend Module Harness
 
     ''' <summary>The next open dialog of type T is handed to oAction, once.</summary>
     Friend Sub Answer(Of T As Form)(oAction As Action(Of T))
-        aAnswers.Add(Function(oForm As Form)
-                         If Not TypeOf oForm Is T Then Return False
-                         oAction(CType(oForm, T))
-                         Return True
-                     End Function)
+        aAnswers.Add(New KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form))(Function(oForm) TypeOf oForm Is T, Sub(oForm) oAction(CType(oForm, T))))
     End Sub
 
-    ''' <summary>The next file dialog gets sFile keyed into its name box, and Open.</summary>
-    Friend Sub ChooseFile(sFile As String)
-        aAnswers.Add(Function(oForm As Form)
-                         If Not oForm.GetType().Name = "DialogForm" Then Return False
-                         oForm.Controls.OfType(Of ComboBox)().First(Function(c) c.Text = "").Text = sFile
-                         oForm.Controls.OfType(Of Button)().First(Function(b) b.Text = "Open").PerformClick()
-                         Return True
-                     End Function)
+    ''' <summary>The next file or folder dialog gets sPath keyed in, and its OK or Open.</summary>
+    Friend Sub ChooseFile(sPath As String)
+        aAnswers.Add(New KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form))(
+            Function(oForm) oForm.GetType().Name = "DialogForm",
+            Sub(oForm)
+                oForm.Controls.OfType(Of ComboBox)().First(Function(c) c.Text = "").Text = sPath
+                oForm.Controls.OfType(Of Button)().First(Function(b) b.Text = "Open").PerformClick()
+            End Sub))
     End Sub
 
     Friend Sub ClickOn(oControl As Control)
@@ -96,34 +92,39 @@ Friend Module Harness
         oTimer.Start()
     End Sub
 
+    ''' <summary>
+    ''' Each shown dialog is taken once. An answer may open further dialogs, which later ticks
+    ''' answer in their turn.
+    ''' </summary>
     Private Sub AnswerOpenDialogs(sender As Object, e As EventArgs)
-        If lBusy Then Exit Sub
-        lBusy = True
-        Try
-            For Each oForm As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                If Not oForm.Visible OrElse Not oForm.Modal Then Continue For
-                If oForm.GetType().Name = "MessageBoxForm" Then
-                    aMessages.Add(oForm.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(oForm))
-                    Dim aButtons = oForm.Controls.OfType(Of Button)().ToList()
-                    Dim oButton = aButtons.FirstOrDefault(Function(b) b.Text.Replace("&", "") = sMsgBoxAnswer)
-                    If oButton Is Nothing Then oButton = aButtons.First()
-                    oButton.PerformClick()
-                Else
-                    For i As Integer = 0 To aAnswers.Count - 1
-                        Try
-                            If Not aAnswers(i)(oForm) Then Continue For
-                        Catch ex As Exception
-                            ' A failed answer is kept for the test to see, and its dialog closed.
-                            aMessages.Add("answer failed: " & ex.ToString())
-                            oForm.Hide()
-                        End Try
-                        aAnswers.RemoveAt(i)
-                        Exit For
-                    Next
-                End If
-            Next
-        Finally
-            lBusy = False
-        End Try
+        aAnswered.RemoveWhere(Function(oForm) Not oForm.Visible)
+        For Each oForm As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            If Not oForm.Visible OrElse Not oForm.Modal OrElse aAnswered.Contains(oForm) Then Continue For
+            If oForm.GetType().Name = "MessageBoxForm" Then
+                aAnswered.Add(oForm)
+                aMessages.Add(oForm.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(oForm))
+                Dim aButtons = oForm.Controls.OfType(Of Button)().ToList()
+                Dim oButton = aButtons.FirstOrDefault(Function(b) b.Text.Replace("&", "") = sMsgBoxAnswer)
+                If oButton Is Nothing Then oButton = aButtons.First()
+                oButton.PerformClick()
+                Continue For
+            End If
+            Dim iAnswer As Integer = aAnswers.FindIndex(Function(a) a.Key(oForm))
+            If iAnswer < 0 Then Continue For
+            Dim oAction As Action(Of Form) = aAnswers(iAnswer).Value
+            aAnswers.RemoveAt(iAnswer)
+            aAnswered.Add(oForm)
+            ' Run from the dialog's message loop, not inside this tick, so that the timer goes on
+            ' ticking while an answer opens further dialogs.
+            oForm.BeginInvoke(New MethodInvoker(Sub()
+                                                    Try
+                                                        oAction(oForm)
+                                                    Catch ex As Exception
+                                                        ' A failed answer is kept for the test to see, and its dialog closed.
+                                                        aMessages.Add("answer failed: " & ex.ToString())
+                                                        oForm.Hide()
+                                                    End Try
+                                                End Sub))
+        Next
     End Sub
 End Module
