@@ -15,9 +15,9 @@ Friend Module Harness
     <ThreadStatic> Private oTimer As Timer
 
     ''' <summary>
-    ''' Starts each test with a database of its own in a new folder, after the main window has
-    ''' loaded. The working folder stays <Documents>/ShowMatch2, which the test run's settings put
-    ''' in a scratch HOME.
+    ''' Starts each test with a database of its own in a new folder, set up as fMain's Load sets it
+    ''' up, after the main window has loaded. The working folder stays <Documents>/ShowMatch2,
+    ''' which the test run's settings put in a scratch HOME.
     ''' </summary>
     Friend Function NewHome(Optional lOpenDatabase As Boolean = True) As String
         aMessages.Clear()
@@ -32,6 +32,7 @@ Friend Module Harness
         If lOpenDatabase Then
             lStatsAvailable = dbCreate()
             lSuperSnooperAvailable = DbSSInitialise()
+            If lStatsAvailable Then dbAddNotes()
         End If
         Return sDBFileLocation
     End Function

@@ -1,5 +1,3 @@
-Imports System.Runtime.ExceptionServices
-
 ''' <summary>
 ''' SuperSnooper's jobs: the background import of a session's reports, and its window's teams,
 ''' players, events, notes and purge. The made league CHU has the teams ROVERS and City Wanderers
@@ -8,12 +6,9 @@ Imports System.Runtime.ExceptionServices
 Public Class SuperSnooperTests
     ''' <summary>Squads, an auction, a transfer and the results round-up (named ascii15.txt).</summary>
     Private ReadOnly aReports() As String = {"intsquad_eng.txt", "aucres07.txt", "trans15.txt", "ascii15.txt"}
-    Private Shared oFailure As Exception
 
-    ''' <summary>Each test starts as the program does: a scratch home, the database and its Notes column.</summary>
     Public Sub New()
         NewHome()
-        dbAddNotes()
     End Sub
 
     ''' <summary>Loads a made session of CHU in iSeason as fMain's Load does, with the background import.</summary>
@@ -26,47 +21,23 @@ Public Class SuperSnooperTests
 
     ''' <summary>Opens SuperSnooper as fMain does, runs oSteps in it, then hides it.</summary>
     Private Shared Sub Snoop(oSteps As Action(Of fSuperSnooper))
-        oFailure = Nothing
-        AnswerOwn(Of fSuperSnooper)(Sub(f)
-                                        oSteps(f)
-                                        f.Hide()
-                                    End Sub)
+        Answer(Of fSuperSnooper)(Sub(f)
+                                     oSteps(f)
+                                     f.Hide()
+                                 End Sub)
         oSuperSnooper = New fSuperSnooper
         oSuperSnooper.ShowDialog()
         oSuperSnooper.Close()
         oSuperSnooper = Nothing
-        If oFailure IsNot Nothing Then ExceptionDispatchInfo.Capture(oFailure).Throw()
         Assert.DoesNotContain(aMessages, Function(s) s.Contains("rror") OrElse s.StartsWith("answer failed"))
     End Sub
 
-    ''' <summary>
-    ''' Answer on a timer of its own: the harness answers one dialog at a time, so a dialog or
-    ''' message box opened from inside its answer would wait for ever. The next open dialog of type
-    ''' T (exactly T if lExact, as the InputBox is a plain Form) gets oSteps; a failure is kept
-    ''' for Snoop and the dialog hidden.
-    ''' </summary>
-    Private Shared Sub AnswerOwn(Of T As Form)(oSteps As Action(Of T), Optional lExact As Boolean = False)
-        Dim oTimer As New Timer With {.Interval = 50}
-        AddHandler oTimer.Tick, Sub()
-                                    Dim oForm As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Visible AndAlso f.Modal AndAlso (Not lExact OrElse f.GetType() Is GetType(T)))
-                                    If oForm Is Nothing Then Return
-                                    oTimer.Dispose()
-                                    Try
-                                        oSteps(oForm)
-                                    Catch ex As Exception
-                                        If oFailure Is Nothing Then oFailure = ex
-                                        oForm.Hide()
-                                    End Try
-                                End Sub
-        oTimer.Start()
-    End Sub
-
-    ''' <summary>Keys sText into the next InputBox and presses its OK.</summary>
+    ''' <summary>Keys sText into the next InputBox (a plain Form) and presses its OK.</summary>
     Private Shared Sub AnswerInputBox(sText As String)
-        AnswerOwn(Of Form)(Sub(f)
-                               f.Controls.OfType(Of TextBox)().Single().Text = sText
-                               f.AcceptButton.PerformClick()
-                           End Sub, True)
+        Answer(Of Form)(Sub(f)
+                            f.Controls.OfType(Of TextBox)().Single().Text = sText
+                            f.AcceptButton.PerformClick()
+                        End Sub)
     End Sub
 
     ''' <summary>Keys the player into the next add/edit player dialog and presses OK.</summary>
@@ -245,12 +216,12 @@ Public Class SuperSnooperTests
         ' The squads name three of the five players again in the next season.
         Import("shomes01.zip", 3, "intsquad_eng.txt")
         Snoop(Sub(f)
-                  AnswerOwn(Of fSSPurge)(Sub(d)
-                                             d.cboSeason.SelectedIndex = d.cboSeason.FindStringExact("Season 3")
-                                             d.cboSession.SelectedIndex = d.cboSession.FindStringExact("Session 1")
-                                             sMsgBoxAnswer = "Yes"
-                                             ClickOn(d.cmdPurge)
-                                         End Sub)
+                  Answer(Of fSSPurge)(Sub(d)
+                                          d.cboSeason.SelectedIndex = d.cboSeason.FindStringExact("Season 3")
+                                          d.cboSession.SelectedIndex = d.cboSession.FindStringExact("Session 1")
+                                          sMsgBoxAnswer = "Yes"
+                                          ClickOn(d.cmdPurge)
+                                      End Sub)
                   ClickOn(f.cmdPurge)
               End Sub)
         Assert.Contains(aMessages, Function(s) s.StartsWith("You are about to delete/purge 2 player(s) from 2 teams."))
