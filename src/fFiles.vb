@@ -30,7 +30,8 @@ Public Class fFiles
     End Sub
 
     Private Sub btnClose_Click(sender As Object, e As EventArgs) Handles btnClose.Click
-        ' Hiding keeps this instance and its text for the next Show.
-        Me.Hide()
+        ' Ending the dialog through DialogResult hides it without disposing it, so this instance and
+        ' its text stay for the next Show (Hide would leave its owner disabled under Mono).
+        Me.DialogResult = DialogResult.OK
     End Sub
 End Class

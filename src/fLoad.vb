@@ -13,7 +13,7 @@ Public Class fLoad
     End Sub
     Private Sub btnAllMatches_Click(sender As Object, e As EventArgs) Handles btnAllMatches.Click
         Tag = "All Matches"
-        Me.Hide()
+        Me.DialogResult = DialogResult.OK
     End Sub
     Private Sub btnMyMatches_Click(sender As Object, e As EventArgs) Handles btnMyMatches.Click
         Dim i, j As Integer
@@ -39,11 +39,11 @@ Public Class fLoad
             Exit Sub
         End If
         Me.Tag = "MyMatches"
-        Me.Hide()
+        Me.DialogResult = DialogResult.OK
     End Sub
     Private Sub btnSelectedMatches_Click(sender As Object, e As EventArgs) Handles btnSelectedMatches.Click
         Me.Tag = "Selected Matches"
-        Me.Hide()
+        Me.DialogResult = DialogResult.OK
     End Sub
     Private Sub lstMatches_Click(sender As Object, e As EventArgs) Handles lstMatches.Click
         ' Selected Matches stays enabled only while at least one line is selected.

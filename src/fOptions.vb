@@ -76,7 +76,7 @@ Public Class fOptions
         ' Hidden rather than closed, so the form and its control values survive for the next time
         ' it is shown.
         My.Application.DoEvents()
-        Me.Hide()
+        Me.DialogResult = DialogResult.OK
 
     End Sub
 
@@ -227,7 +227,7 @@ Public Class fOptions
 
     Private Sub btnCancel_Click(sender As Object, e As EventArgs) Handles btnCancel.Click
         ' Nothing is saved here. Colour picks stay in the hidden form's labels.
-        Me.Hide()
+        Me.DialogResult = DialogResult.Cancel
     End Sub
 
     Private Sub btnAdd_Click(sender As Object, e As EventArgs) Handles btnAdd.Click

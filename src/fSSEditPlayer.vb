@@ -22,7 +22,7 @@ Public Class fSSEditPlayer
 
     Private Sub cmdCancel_Click(sender As Object, e As EventArgs) Handles cmdCancel.Click
         Me.Tag = ""
-        Me.Hide()
+        Me.DialogResult = DialogResult.Cancel
     End Sub
 
     Private Sub cmdOk_Click(sender As Object, e As EventArgs) Handles cmdOk.Click
@@ -42,8 +42,9 @@ Public Class fSSEditPlayer
             End If
         Next
 
-        ' Hiding keeps the form alive, so the caller can still read Tag and the fields.
+        ' DialogResult ends the dialog without disposing it, so the caller can still read Tag and the
+        ' fields.
         Me.Tag = "OK"
-        Me.Hide()
+        Me.DialogResult = DialogResult.OK
     End Sub
 End Class

@@ -27,7 +27,7 @@ Public Class fSSGetSeason
             txtSeason.Focus()
         Else
             ' Hidden rather than closed, so the form and its entries stay readable afterwards.
-            Me.Hide()
+            Me.DialogResult = DialogResult.OK
         End If
     End Sub
 End Class

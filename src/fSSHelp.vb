@@ -1,7 +1,7 @@
 Public Class fSSHelp
 
     Private Sub cmdOK_Click(sender As Object, e As EventArgs) Handles cmdOK.Click
-        ' Hide rather than Close keeps this form undisposed for reuse.
-        Hide()
+        ' DialogResult rather than Close keeps this form undisposed for reuse.
+        Me.DialogResult = DialogResult.OK
     End Sub
 End Class

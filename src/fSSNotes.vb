@@ -5,13 +5,14 @@ Public Class fSSNotes
 
     Private Sub cmdCancel_Click(sender As Object, e As EventArgs) Handles cmdCancel.Click
         Me.Tag = ""
-        Me.Hide()
+        Me.DialogResult = DialogResult.Cancel
     End Sub
 
     Private Sub cmdOk_Click(sender As Object, e As EventArgs) Handles cmdOk.Click
-        ' Hiding keeps the form alive, so the caller can still read Tag and the fields.
+        ' DialogResult ends the dialog without disposing it, so the caller can still read Tag and the
+        ' fields.
         Me.Tag = "OK"
-        Me.Hide()
+        Me.DialogResult = DialogResult.OK
     End Sub
 
     Private Sub txtManager_TextChanged(sender As Object, e As EventArgs) Handles txtManager.TextChanged

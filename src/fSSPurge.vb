@@ -42,7 +42,7 @@ Public Class fSSPurge
 
         If iResult = vbNo Then
             Me.Tag = ""
-            Me.Hide()
+            Me.DialogResult = DialogResult.Cancel
             Exit Sub
         End If
 
@@ -52,13 +52,13 @@ Public Class fSSPurge
 
         ' Tag becomes "Purged" whether or not ldbPurge reports success; No and Cancel leave it "".
         Me.Tag = "Purged"
-        Me.Hide()
+        Me.DialogResult = DialogResult.OK
 
 
     End Sub
 
     Private Sub cmdCancel_Click(sender As Object, e As EventArgs) Handles cmdCancel.Click
         Me.Tag = ""
-        Me.Hide()
+        Me.DialogResult = DialogResult.Cancel
     End Sub
 End Class

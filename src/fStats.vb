@@ -29,10 +29,11 @@ Public Class fStats
         End If
     End Sub
     ''' <summary>
-    ''' Hiding keeps this instance and its selections for the next time it is shown.
+    ''' DialogResult ends the dialog without disposing it, so this instance and its selections stay
+    ''' for the next time it is shown.
     ''' </summary>
     Private Sub btnClose_Click(sender As Object, e As EventArgs) Handles btnClose.Click
-        Me.Hide()
+        Me.DialogResult = DialogResult.OK
     End Sub
 
     Private Sub fStats_Load(sender As Object, e As EventArgs) Handles MyBase.Load

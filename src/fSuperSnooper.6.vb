@@ -305,7 +305,7 @@ Partial Public Class fSuperSnooper
     Private Sub cmdOK_Click(sender As Object, e As EventArgs) Handles cmdOK.Click
 
         ' Hidden rather than closed, so this form instance and its state remain for reuse.
-        Me.Hide()
+        Me.DialogResult = DialogResult.OK
 
     End Sub
 

@@ -123,7 +123,7 @@ Friend Module Harness
                                                     Catch ex As Exception
                                                         ' A failed answer is kept for the test to see, and its dialog closed.
                                                         aMessages.Add("answer failed: " & ex.ToString())
-                                                        oForm.Hide()
+                                                        oForm.DialogResult = DialogResult.Cancel
                                                     End Try
                                                 End Sub))
         Next

@@ -24,10 +24,7 @@ Public Class MainTests
     ''' <summary>Unzips a made session and runs the display parse, watching all matches.</summary>
     Friend Shared Sub LoadSession(sZip As String)
         Assert.True(UnzipLeagueFile(sZip))
-        Answer(Of fLoad)(Sub(f)
-                             f.Tag = "All Matches"
-                             f.Hide()
-                         End Sub)
+        Answer(Of fLoad)(Sub(f) ClickOn(f.btnAllMatches))
         Assert.True(LIoOpenDisplay(False))
     End Sub
 

@@ -4,14 +4,12 @@ Public Class SeasonTests
 
     Private Shared Sub LoadThroughButton(oMain As fMain, sZip As String)
         ChooseFile(sZip)
-        Answer(Of fLoad)(Sub(f)
-                             f.Tag = "All Matches"
-                             f.Hide()
-                         End Sub)
+        Answer(Of fLoad)(Sub(f) ClickOn(f.btnAllMatches))
         ClickOn(oMain.picLoad)
         While oMain.BackgroundWorker1.IsBusy
             Application.DoEvents()
         End While
+        Assert.True(oMain.Enabled)
     End Sub
 
     <Fact>

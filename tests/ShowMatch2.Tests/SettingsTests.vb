@@ -45,7 +45,7 @@ Public Class SettingsTests
         Dim oDesk As fLoad = Nothing
         Answer(Of fLoad)(Sub(f)
                              oDesk = f
-                             f.Hide()
+                             ClickOn(f.btnAllMatches)
                          End Sub)
         LIoOpenDisplay(False)
         Global.ShowMatch2.My.MySettings.Default.sMyNewsroom = ""

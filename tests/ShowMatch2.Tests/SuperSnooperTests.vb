@@ -23,7 +23,7 @@ Public Class SuperSnooperTests
     Private Shared Sub Snoop(oSteps As Action(Of fSuperSnooper))
         Answer(Of fSuperSnooper)(Sub(f)
                                      oSteps(f)
-                                     f.Hide()
+                                     ClickOn(f.cmdOK)
                                  End Sub)
         oSuperSnooper = New fSuperSnooper
         oSuperSnooper.ShowDialog()
@@ -67,8 +67,7 @@ Public Class SuperSnooperTests
         ' Taken before LoadSession's own answer, to see the news desk find the results report.
         Answer(Of fLoad)(Sub(f)
                              sOther = f.labOther.Text
-                             f.Tag = "All Matches"
-                             f.Hide()
+                             ClickOn(f.btnAllMatches)
                          End Sub)
         Import("shomes15.zip", 2, aReports)
         Assert.Equal("1 other files", sOther)
