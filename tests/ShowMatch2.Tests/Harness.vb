@@ -64,7 +64,7 @@ Friend Module Harness
         aAnswers.Add(New KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form))(Function(oForm) TypeOf oForm Is T, Sub(oForm) oAction(CType(oForm, T))))
     End Sub
 
-    ''' <summary>The next file or folder dialog gets sPath keyed in, and its OK or Open.</summary>
+    ''' <summary>The next file dialog gets sPath keyed into its name box, and Open.</summary>
     Friend Sub ChooseFile(sPath As String)
         aAnswers.Add(New KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form))(
             Function(oForm) oForm.GetType().Name = "DialogForm",
