@@ -10,17 +10,20 @@ Public Class SettingsTests
         MainTests.LoadSession(MakeZip("shomes07.zip", #2026-03-02#, aSession07))
         Dim sNewFolder As String = Path.Combine(Path.GetTempPath(), "sm2-moved-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(sNewFolder)
+        Dim sOpenAfterMove As String = ""
         Answer(Of fOptions)(Sub(f)
                                 Answer(Of Form)(Sub(d)
                                                     f.FolderBrowserDialog1.SelectedPath = sNewFolder
                                                     d.Controls.OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick()
                                                 End Sub)
                                 ClickOn(f.labDbFileLocation)
+                                sOpenAfterMove = MainTests.Query("PRAGMA database_list")(0)(2)
                                 ClickOn(f.cmdBackup)
                                 ClickOn(f.btnOK)
                             End Sub)
         ClickOn(MainForm().picSettings)
         Assert.Equal(sNewFolder, sDBFileLocation)
+        Assert.Equal(Path.Combine(sNewFolder, "ShowMatch2.db"), sOpenAfterMove)
         Assert.Equal(4L, MainTests.Query("SELECT COUNT(*) FROM TeamStats")(0)(0))
         Assert.Single(Directory.GetFiles(Path.Combine(sNewFolder, "dbBackup"), "Showmatch*.db"))
 
