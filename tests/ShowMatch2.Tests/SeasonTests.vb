@@ -25,7 +25,7 @@ Public Class SeasonTests
                                                             ClickOn(f.cmdOK)
                                                         End Sub
         Answer(oAnswerSeason)
-        LoadThroughButton(oMain, MakeZip("shomes07.zip", #2026-03-02#, aSession))
+        LoadThroughButton(oMain, MakeZip("shomes07.zip", #2026-03-14#, aSession))
         Assert.Equal(1, iAsked)
         Dim aLeagues(0) As String
         dbGetLeagues(aLeagues)
@@ -35,7 +35,7 @@ Public Class SeasonTests
 
         sMsgBoxAnswer = "Yes"
         Answer(oAnswerSeason)
-        LoadThroughButton(oMain, MakeZip("shomes08.zip", #2026-03-09#, aSession))
+        LoadThroughButton(oMain, MakeZip("shomes08.zip", #2026-03-21#, aSession))
         Assert.Equal(1, iAsked)
         Assert.True(ldbGetLastSessionNo("BRU"))
         Assert.Equal({3, 8}, {iSeasonNo, iSessionNo})
