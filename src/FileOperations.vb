@@ -292,7 +292,7 @@ Module FileOperations
                 .btnAllMatches.Visible = True
                 .btnAllMatches.Enabled = True
                 .btnMyMatches.Visible = True
-                If aMyTeams Is Nothing Then .btnMyMatches.Enabled = False
+                .btnMyMatches.Enabled = aMyTeams IsNot Nothing AndAlso UBound(aMyTeams) > -1
                 .btnSelectedMatches.Visible = True
 
             End If
@@ -953,7 +953,7 @@ Module FileOperations
         ' The name is expected to end in a four-character extension such as ".zip".
         sZipFile = Left(sZipFile, Len(sZipFile) - 4)
 
-        iPos = InStrRev(sZipFile, "\")
+        iPos = Math.Max(InStrRev(sZipFile, "\"), InStrRev(sZipFile, "/"))
         If iPos > 0 Then
             sZipFile = Mid(sZipFile, iPos + 1)
         End If

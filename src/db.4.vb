@@ -422,6 +422,8 @@ Partial Module db
         Dim sFolder As String = System.IO.Path.Combine(My.Computer.FileSystem.SpecialDirectories.MyDocuments, sProgTitle)
         'first process all files that do not begin with "ASCII"
         Dim f As String = Dir(sFolder & "\*.txt", FileAttribute.Normal)
+        ' They are parsed in name order, as Windows lists them, whatever order Dir gives.
+        Dim aFiles As New List(Of String)
         ' Dir() without arguments returns the next match of the last pattern and an empty string
         ' when done, so no other Dir search may start inside this loop.
         While Len(f) > 0
@@ -431,10 +433,14 @@ Partial Module db
             If Left(UCase(f), 5) = "ASCII" Then
                 'ignore
             Else
-                DbSSParseSingleFile(sFolder & "\" & f)
+                aFiles.Add(f)
             End If
             f = Dir()
         End While
+        aFiles.Sort(StringComparer.OrdinalIgnoreCase)
+        For Each f In aFiles
+            DbSSParseSingleFile(sFolder & "\" & f)
+        Next
         'then process those that do
         Dim f1 As String = Dir(sFolder & "\*.txt", FileAttribute.Normal)
         ' Second pass: ASCII-prefixed files are always parsed after all others.

@@ -416,6 +416,9 @@ Partial Module db
                                     If iPos > 0 Then
                                         sLine = Mid(sLine, iPos + 1)
                                     End If
+                                ElseIf iPos = 1 Then
+                                    ' An empty home column is dropped too.
+                                    sLine = Mid(sLine, 2)
                                 End If
 
                                 ' Same rules as the home column, but recorded against sAwayTeam,

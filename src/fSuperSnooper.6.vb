@@ -485,6 +485,9 @@ Partial Public Class fSuperSnooper
 
             .ShowDialog()
 
+            ' The purged players' cards go: the team's cards are loaded again.
+            If .Tag = "Purged" Then chkThisSeason_CheckedChanged(sender, e)
+
         End With
 
         oForm.Close()

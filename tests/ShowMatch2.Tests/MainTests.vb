@@ -58,6 +58,32 @@ Public Class MainTests
         Assert.Equal({0L, 0L, 1L, 0L}, aRows.Select(Function(r) CLng(r(1))).ToArray())
     End Sub
 
+    ''' <summary>Issue 11: the session number comes from the zip's own name, whatever folder it lies in.</summary>
+    <Fact>
+    Public Sub Load_TakesTheSessionFromTheZipsNameInAnyFolder()
+        NewHome()
+        Dim sZip As String = "/tmp/s3-" & Guid.NewGuid().ToString("N") & "/in/shomes11.zip"
+        Directory.CreateDirectory(Path.GetDirectoryName(sZip))
+        File.Move(MakeZip("shomes11.zip", #2026-03-02#, aSession07), sZip)
+        Assert.True(UnzipLeagueFile(sZip))
+        Assert.Equal(11, iSessionNo)
+    End Sub
+
+    ''' <summary>Issue 10: Select offers My Matches when my teams are set, and it picks only their matches.</summary>
+    <Fact>
+    Public Sub Select_OffersMyMatchesAndPicksOnlyThem()
+        NewHome()
+        LoadSession(MakeZip("shomes07.zip", #2026-03-02#, aSession07))
+        lFileLoaded = True
+        aMyTeams = {"ATHLETIC"}
+        Answer(Of fLoad)(Sub(f)
+                             Assert.True(f.btnMyMatches.Enabled)
+                             ClickOn(f.btnMyMatches)
+                         End Sub)
+        ClickOn(MainForm().picSelect)
+        Assert.Equal({1}, aMatchesToWatch)
+    End Sub
+
     <Fact>
     Public Sub Watch_ReplaysTheMatchToItsFinalScore()
         NewHome()

@@ -84,6 +84,21 @@ Public Class SuperSnooperTests
                      Rows("SELECT PlayerName, Comment FROM Players JOIN Events USING (PlayerID) ORDER BY PlayerName, Comment"))
     End Sub
 
+    ''' <summary>Issue 11: the reports are read in name order, so the transfer moves the player the squad report added.</summary>
+    <Fact>
+    Public Sub Import_ReadsTheReportsInNameOrder()
+        Import("shomes11.zip", 2, "repsquad.txt", "trans11.txt")
+        Assert.Equal({"CHUROVERS         C WHITE"}, Rows("SELECT PlayerID FROM Players"))
+    End Sub
+
+    ''' <summary>Issue 11: beside an empty home column, the away column of the results round-up is read as on any line.</summary>
+    <Fact>
+    Public Sub Import_ReadsTheAwayColumnBesideAnEmptyHomeColumn()
+        Import("shomes07.zip", 2, "ascii07.txt")
+        Assert.Equal({"CHUCITY WANDERERS C WHITE | Scored 1 goal(s) in ROVERS vs CITY WANDERERS", "CHUCITY WANDERERS C WHITE | Sent off in match ROVERS vs CITY WANDERERS"},
+                     Rows("SELECT PlayerID, Comment FROM Events WHERE PlayerID LIKE '%C WHITE%' ORDER BY Comment"))
+    End Sub
+
     <Fact>
     Public Sub ChoosingATeam_ListsItsPlayersByAreaWithTheirEvents()
         Import("shomes15.zip", 2, aReports)
@@ -215,6 +230,7 @@ Public Class SuperSnooperTests
         ' The squads name three of the five players again in the next season.
         Import("shomes01.zip", 3, "intsquad_eng.txt")
         Snoop(Sub(f)
+                  f.cboTeam.SelectedIndex = f.cboTeam.FindString("City Wanderers")
                   Answer(Of fSSPurge)(Sub(d)
                                           d.cboSeason.SelectedIndex = d.cboSeason.FindStringExact("Season 3")
                                           d.cboSession.SelectedIndex = d.cboSession.FindStringExact("Session 1")
@@ -222,6 +238,9 @@ Public Class SuperSnooperTests
                                           ClickOn(d.cmdPurge)
                                       End Sub)
                   ClickOn(f.cmdPurge)
+                  ' The purged K Lee's card goes at once.
+                  Assert.StartsWith("A Jones", f.labMFPlayer1.Text)
+                  Assert.False(f.labMFPlayer2.Visible)
               End Sub)
         Assert.Contains(aMessages, Function(s) s.StartsWith("You are about to delete/purge 2 player(s) from 2 teams."))
         Assert.Equal({"A Jones", "B BROWN", "J SMITH"}, Rows("SELECT PlayerName FROM Players ORDER BY PlayerName"))
