@@ -741,6 +741,9 @@ Public Class fMain
 
     Private Sub picPlay_Click(sender As Object, e As EventArgs) Handles picPlay.Click
 
+        ' The replay runs inside this handler: let go of the mouse, so that the other buttons
+        ' take their own clicks while a match plays.
+        picPlay.Capture = False
         ' When a match is paused, Play only releases the wait inside lWatchThisMatch, which is
         ' still running further up the stack.
         If lMatchPaused Then
