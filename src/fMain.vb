@@ -535,6 +535,9 @@ Public Class fMain
                 Exit For
             End If
         Next
+        ' A pause or skip asked for in the shoot-out or on the final whistle ends with this match.
+        lPauseRequested = False
+        lSkipRequested = False
         lWatchingMatch = False
         ' The result is always True; callers read lStopRequested to learn how the match ended.
         Return True

@@ -84,15 +84,21 @@ Public Class MainTests
         Assert.Equal({1}, aMatchesToWatch)
     End Sub
 
-    <Fact>
-    Public Sub Watch_ReplaysTheMatchToItsFinalScore()
+    ''' <summary>Loads the two matches of Display.BRU, and shortens every wait of the replay.</summary>
+    Private Function FastReplay() As fMain
         NewHome()
         LoadSession(MakeZip("shomes07.zip", #2026-03-02#, aSession07))
-        Global.ShowMatch2.My.MySettings.Default.iPenaltyDelay = 1
+        Global.ShowMatch2.My.MySettings.Default.iPenaltyDelay = 20
         Dim oMain As fMain = MainForm()
         For Each sDelay As String In {"iLongDelay", "iShortDelay"}
             GetType(fMain).GetField(sDelay, BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(oMain, 1)
         Next
+        Return oMain
+    End Function
+
+    <Fact>
+    Public Sub Watch_ReplaysTheMatchToItsFinalScore()
+        Dim oMain As fMain = FastReplay()
         CallPrivate(oMain, "lWatchThisMatch", 0)
         Assert.Equal("ROVERS 1 : 0 UNITED", oMain.labScore.Text)
         Assert.Equal("J.SMITH (23)", oMain.labHomeScorers.Text)
@@ -100,6 +106,25 @@ Public Class MainTests
         Assert.Contains("P.BROWN", oMain.labAwayBooking.Text)
         Assert.Contains("T.GREEN", oMain.labHomeInjured.Text)
         Assert.False(lWatchingMatch)
+    End Sub
+
+    ''' <summary>Issue 14: a Skip pressed in a shoot-out ends with that match, and the next match plays in full.</summary>
+    <Fact>
+    Public Sub Watch_SkipInAShootOutEndsWithThatMatch()
+        Dim oMain As fMain = FastReplay()
+        Dim oClicker As New Timer With {.Interval = 1}
+        AddHandler oClicker.Tick, Sub()
+                                      If oMain.Controls.OfType(Of Label)().Any(Function(l) l.Text.Contains("steps up to take a penalty")) Then
+                                          oClicker.Stop()
+                                          ClickOn(oMain.picSkip)
+                                      End If
+                                  End Sub
+        oClicker.Start()
+        CallPrivate(oMain, "lWatchThisMatch", 1)
+        oClicker.Dispose()
+        Assert.Equal("CITY 1 : 3 ATHLETIC", oMain.labScore.Text)
+        CallPrivate(oMain, "lWatchThisMatch", 0)
+        Assert.Equal("ROVERS 1 : 0 UNITED", oMain.labScore.Text)
     End Sub
 
     <Fact>
