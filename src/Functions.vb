@@ -72,6 +72,7 @@ Module Functions
         End If
         graphicsObj.DrawRectangle(colDash, rRectangle)
         graphicsObj.FillRectangle(aBrushC, rRectangle)
+        colDash.Dispose() : aBrushC.Dispose() : graphicsObj.Dispose()
 
     End Sub
 
@@ -90,6 +91,7 @@ Module Functions
         rRectangle = New Rectangle(nX - 20, nY, 12, 12)
         graphicsObj.DrawRectangle(colDash, rRectangle)
         graphicsObj.FillRectangle(aBrushC, rRectangle)
+        colDash.Dispose() : aBrushC.Dispose()
 
         colDash = New Pen(Color.Red, 1)
         aBrushC = New SolidBrush(Color.Red)
@@ -101,6 +103,7 @@ Module Functions
         rRectangle = New Rectangle(nX - 15, nY, 2, 12)
         graphicsObj.DrawRectangle(colDash, rRectangle)
         graphicsObj.FillRectangle(aBrushC, rRectangle)
+        colDash.Dispose() : aBrushC.Dispose() : graphicsObj.Dispose()
 
     End Sub
 
@@ -127,6 +130,7 @@ Module Functions
         rRectangle = New Rectangle(0, frm.Height - 70, frm.Width * nTotal, frm.Height)
         graphicsObj.DrawRectangle(colDash, rRectangle)
         graphicsObj.FillRectangle(aBrushC, rRectangle)
+        colDash.Dispose() : aBrushC.Dispose()
 
         colDash = New Pen(Color.Blue, 1)
         aBrushC = New SolidBrush(Color.Blue)
@@ -135,6 +139,7 @@ Module Functions
         rRectangle = New Rectangle(frm.Width * nTotal, frm.Height - 70, frm.Width, frm.Height)
         graphicsObj.DrawRectangle(colDash, rRectangle)
         graphicsObj.FillRectangle(aBrushC, rRectangle)
+        colDash.Dispose() : aBrushC.Dispose() : graphicsObj.Dispose()
 
     End Sub
 
@@ -221,24 +226,24 @@ Module Functions
         sText = sText.PadRight(4, sPadChar)
         txtStat2.Text = txtStat2.Text & sText & vbCrLf
 
-        '*** Away team with on-target but missed
+        '*** Home team with on-target but missed
         Dim iMisses2 As Integer
-        iMisses2 = iAwayShotsOnTarget - iAwayScore
+        iMisses2 = iHomeShotsOnTarget - iHomescore
         ' With no goals, every on-target shot counts as missed, so 100% is set without dividing.
-        If iAwayScore = 0 Then
+        If iHomescore = 0 And iHomeShotsOnTarget > 0 Then
             sText = "100% | "
         Else
-            sText = IIf(iAwayShotsOnTarget = 0, "0% | ", Format((iMisses2 / iAwayShotsOnTarget) * 100, "##0") & "% | ")
+            sText = IIf(iHomeShotsOnTarget = 0, "0% | ", Format((iMisses2 / iHomeShotsOnTarget) * 100, "##0") & "% | ")
             sText = sText.PadLeft(7, sPadChar)
         End If
 
         txtStat2.Text = txtStat2.Text & vbCrLf & sText
-        '*** Home team with on-target but missed
-        If iHomescore = 0 Then
+        '*** Away team with on-target but missed
+        If iAwayScore = 0 And iAwayShotsOnTarget > 0 Then
             sText = "100%"
         Else
-            iMisses2 = iHomeShotsOnTarget - iHomescore
-            sText = IIf(iHomeShotsOnTarget = 0, "0%", Format((iMisses2 / iHomeShotsOnTarget) * 100, "##0") & "%")
+            iMisses2 = iAwayShotsOnTarget - iAwayScore
+            sText = IIf(iAwayShotsOnTarget = 0, "0%", Format((iMisses2 / iAwayShotsOnTarget) * 100, "##0") & "%")
             sText = sText.PadRight(4, sPadChar)
         End If
 

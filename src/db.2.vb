@@ -125,6 +125,7 @@ Partial Module db
         ' The select's reader is finished before the write. A fresh command is used so @ID is not
         ' added a second time to the same parameter list.
         SqliteDatareader.Close()
+        SqliteCmd.Dispose()
 
         'replace existing Sqlite command object with fresh one
         SqliteCmd = sqlCon.CreateCommand()
@@ -137,6 +138,7 @@ Partial Module db
             SqliteCmd.Parameters.AddWithValue("@TeamName", sHomeName)
         End If
         SqliteCmd.ExecuteNonQuery()
+        SqliteCmd.Dispose()
 
         ' Then away team
         UniqueRecordNumber = sLeagueKey & "01" + Format(iSessionNo, "00") & sAwayName
@@ -186,6 +188,7 @@ Partial Module db
             Loop
         End If
         SqliteDatareader.Close()
+        SqliteCmd.Dispose()
 
         SqliteCmd = sqlCon.CreateCommand()
         SqliteCmd.CommandText = sql
@@ -197,6 +200,7 @@ Partial Module db
         ' Each team is written in its own statement with no transaction. If the away write fails,
         ' the match stays counted for the home team only.
         SqliteCmd.ExecuteNonQuery()
+        SqliteCmd.Dispose()
 
     End Sub
 
@@ -263,14 +267,15 @@ Partial Module db
         Dim SqliteDatareader As SQLiteDataReader
         SqliteDatareader = SqliteCmd2.ExecuteReader()
 
-        ' A load error is caught and dropped, so the caller gets whatever rows were loaded,
-        ' possibly none.
+        ' A load error is shown, so a partial or empty table is not taken for the full report.
         Try
             dtStats.Load(SqliteDatareader)
         Catch ex As Exception
+            MsgBox("Error whilst loading the stats. " & ex.Message, MsgBoxStyle.Exclamation, sProgTitle)
         End Try
 
         SqliteDatareader.Close()
+        SqliteCmd2.Dispose()
 
         Return dtStats
 

@@ -292,14 +292,13 @@ Partial Module db
             sqlStatement = "SELECT TeamName, cast ((OnTargetAgainst-GoalsAgainst) * 100 / OnTargetAgainst as decimal (10,2)) as 'Saved (%)' " &
             "From TeamStats " &
             "Where League = @League" &
-            " AND SessionNo = " & Str(iSessionNo)
+            " AND SessionNo = " & Str(iSessionNo) & " AND OnTargetAgainst > 0"
             If lIgnoreNonLeague Then 'only teams from the league being viewed, can be selected
                 sqlStatement = sqlStatement & " AND NonLeague = FALSE "
             End If
             ' Saves are shots on target that did not go in. For example, 8 on target against with
-            ' 2 goals gives 600/8 = 75. A team with no shots on target against divides by zero,
-            ' which SQLite returns as NULL; GetInt32 then fails and the Catch leaves that team off
-            ' the chart.
+            ' 2 goals gives 600/8 = 75. A team with no shots on target against has no rate and is
+            ' left out, so it takes none of the ten places.
             sqlStatement = sqlStatement & " ORDER BY cast ((OnTargetAgainst-GoalsAgainst) * 100 / OnTargetAgainst as decimal (10,2)) "
             ' A higher save rate is better, so unlike the counts above, best sorts descending.
             sqlStatement = sqlStatement & IIf(lBest, " desc ", " asc ")
@@ -316,7 +315,7 @@ Partial Module db
             End If
             ' The sums are taken before dividing. For example, sessions with 6 of 8 saved and 1 of
             ' 2 saved give 7*100/10 = 70, not the average of 75 and 50.
-            sqlStatement = sqlStatement & " GROUP BY TeamName " &
+            sqlStatement = sqlStatement & " GROUP BY TeamName HAVING SUM(OnTargetAgainst) > 0 " &
                            " ORDER BY cast (SUM((OnTargetAgainst-GoalsAgainst)) * 100 / SUM(OnTargetAgainst) as decimal (10,2)) "
             sqlStatement = sqlStatement & IIf(lBest, " desc ", " asc ")
             sqlStatement = sqlStatement & "LIMIT 10;"

@@ -27,6 +27,7 @@ Public Class fStats
                 gGraphics.DrawString(sTabText, fFont, Brushes.Silver, iXPos, iYpos)
             End If
         End If
+        fFont.Dispose()
     End Sub
     ''' <summary>
     ''' DialogResult ends the dialog without disposing it, so this instance and its selections stay
