@@ -628,6 +628,7 @@ Partial Module db
             'team already exists so close reader
             sqlReader.Close()
         Else
+            sqlReader.Close()
             'create new team record
             sCheck = "INSERT INTO Teams (TeamID, TeamName, League, Manager, Created, CreatedDate ) VALUES ('" & sTeamKey & _
             "', '" & sTeamName & "', '" & sLeagueKey & "', '" & Space(15) & "', '" & Format((iSeasonNo), "00") & Format(iSessionNo, "00") & "','" & Format(Now, "dd/MM/yy") & "');"
@@ -637,6 +638,7 @@ Partial Module db
                 sqlCmd = sqlCon.CreateCommand
                 sqlCmd.CommandText = sCheck
                 sqlReader = sqlCmd.ExecuteReader
+                sqlReader.Close()
             Catch ex As Exception
                 ' A failed insert only shows a message, and the caller carries on with the next
                 ' line.

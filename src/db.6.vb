@@ -70,6 +70,7 @@ Partial Module db
                 Catch ex As Exception
                 End Try
             End While
+            dr.Close()
 
             ' check that both dates are not blank
             If Len(sLastUpdated) < 4 Then sLastUpdated = Format(Functions.iSeasonNo, "00") & Format(Functions.iSessionNo, "00")
@@ -104,13 +105,14 @@ Partial Module db
                         Functions.iSSPlayerUpdated = Functions.iSSPlayerUpdated + 1
                     Catch ex As Exception
                         MsgBox("Error whilst trying to update record for '" & sPlayerName & "'", MsgBoxStyle.Exclamation, Functions.sProgTitle)
-                        ' If the Try failed, dr still refers to the lookup reader, so that reader
-                        ' is the one closed here.
+                        ' If the Try failed, dr still refers to the lookup reader, which was
+                        ' closed above.
                         DbSSAddPlayer = False : dr.Close() : Functions.iSSErrors += 1 : Exit Function
                     End Try
                 End If
             End If
         Else
+            dr.Close()
             ' The player isn't in the Players database yet - so add them here
             sSql = "INSERT INTO Players (PlayerID, TeamID, PlayerName, Area, PlayerType, PlayerAge, PlayerLevel, PlayerCategory, IsStar, LastUpdated, LastSeen, Created, CreatedDate ) VALUES (" &
                 "@PlayerID, @TeamID, @PlayerName, '" & sSubstitute & "', @PlayerType, " & Str(iPlayerAge) & ", " & Str(iPlayerLevel) & ", @PlayerCategory, " & IIf(lIsStar, "True", "False") & ", " &
@@ -182,6 +184,7 @@ Partial Module db
 
         Dim cCmd As SQLiteCommand
         Dim dr As SQLiteDataReader
+        Dim lMoved As Boolean = False
 
         ' Move the player from the old team to the new team
         ' Look for the player in the Players database - try various entries (unknown Starfikation)
@@ -202,6 +205,7 @@ Partial Module db
                 Catch ex As Exception
                 End Try
             End While
+            dr.Close()
 
             ' check that both dates are not blank
             If Len(sLastUpdated) < 4 Then sLastUpdated = Format(Functions.iSeasonNo, "00") & Format(Functions.iSessionNo, "00")
@@ -224,6 +228,7 @@ Partial Module db
                     cCmd.Parameters.AddWithValue("@PlayerID", sToTeamKey & sPlayerName)
                     dr = cCmd.ExecuteReader
                     If dr.HasRows Then
+                        dr.Close()
                         ' delete the record
                         sSql = "DELETE FROM Players WHERE PlayerID = @PlayerID;"
                         Try
@@ -232,8 +237,11 @@ Partial Module db
                             cCmd.Parameters.AddWithValue("@PlayerID", sToTeamKey & sPlayerName)
                             dr = cCmd.ExecuteReader
                         Catch ex As Exception
+                            Functions.iSSErrors += 1
+                            MsgBox("Error whilst trying to delete record for '" & Trim(sPlayerName) & "' in '" & Trim(sToTeamName) & "'", MsgBoxStyle.Exclamation, Functions.sProgTitle)
                         End Try
                     End If
+                    dr.Close()
 
                     ' The existing row is renamed in place rather than copied, so it keeps its
                     ' Created and CreatedDate values.
@@ -251,7 +259,9 @@ Partial Module db
                         cCmd.Parameters.AddWithValue("@PlayerType", If(sPlayertype, ""))
                         cCmd.Parameters.AddWithValue("@PlayerCategory", If(sPlayerCategory, ""))
                         dr = cCmd.ExecuteReader
+                        dr.Close()
                         Functions.iSSPlayerUpdated = Functions.iSSPlayerUpdated + 1
+                        lMoved = True
                     Catch ex As Exception
                         ' A failed rename does not stop the Events update below.
                         Functions.iSSErrors += 1
@@ -266,6 +276,7 @@ Partial Module db
                         cCmd.Parameters.AddWithValue("@ToPlayerID", sToTeamKey & sPlayerName)
                         cCmd.Parameters.AddWithValue("@FromPlayerID", sFromTeamKey & sPlayerName)
                         dr = cCmd.ExecuteReader
+                        dr.Close()
                     Catch ex As Exception
                         MsgBox("Error whilst trying to update record for '" & Trim(sPlayerName) & "' in '" & Trim(sFromTeamName) & "'", MsgBoxStyle.Exclamation, Functions.sProgTitle)
                     End Try
@@ -273,6 +284,7 @@ Partial Module db
                 End If
             End If
         End If
+        dr.Close()
 
         ' Update (or insert) the player record for the correct team
 
@@ -280,10 +292,9 @@ Partial Module db
 
         sSql = "SELECT PlayerID, LastUpdated, LastSeen FROM Players WHERE PlayerID = @PlayerID LIMIT 1;"
 
-        ' This lookup always runs, whether or not the move above happened. After a successful move
-        ' the row now holds the destination key and the current LastUpdated, so it passes the
-        ' check again and is updated a second time, counting twice in iSSPlayerUpdated. If the
-        ' player was not found in the old team, a new row is inserted here instead.
+        ' This lookup always runs, whether or not the move above happened. A row just moved there
+        ' is already up to date and counted, so it is not updated again. If the player was not
+        ' found in the old team, a new row is inserted here instead.
         cCmd = sqlCon.CreateCommand
         cCmd.CommandText = sSql
         cCmd.Parameters.AddWithValue("@PlayerID", sToTeamKey & sPlayerName)
@@ -299,13 +310,14 @@ Partial Module db
                 Catch ex As Exception
                 End Try
             End While
+            dr.Close()
 
             ' check that both dates are not blank
             If Len(sLastUpdated) < 4 Then sLastUpdated = Format(Functions.iSeasonNo, "00") & Format(Functions.iSessionNo, "00")
             If Len(sLastSeen) < 4 Then sLastSeen = Format(Functions.iSeasonNo, "00") & Format(Functions.iSessionNo, "00")
 
             ' if we've already updated the record then don't do it again!
-            If Val(Left(sLastUpdated, 2)) <= Functions.iSeasonNo Then
+            If Not lMoved And Val(Left(sLastUpdated, 2)) <= Functions.iSeasonNo Then
                 If Val(Left(sLastUpdated, 2)) < Functions.iSeasonNo Or Val(Mid(sLastUpdated, 3, 2)) <= Functions.iSessionNo Then
                     ' check if records need to be updated for LastSeen
                     If Val(Left(sLastSeen, 2)) <= Functions.iSeasonNo Then
@@ -334,6 +346,7 @@ Partial Module db
                 End If
             End If
         Else
+            dr.Close()
             ' The player isn't in the Players database yet - so add them here
             sSql = "INSERT INTO Players (PlayerID, TeamID,  PlayerName, Area, PlayerType, PlayerAge, PlayerLevel, PlayerCategory, IsStar, LastUpdated, LastSeen, Created, CreatedDate ) VALUES (" &
                 "@PlayerID, @TeamID, @PlayerName, '" & sSubstitute & "', @PlayerType, " & Str(iPlayerAge) & ", " & Str(iPlayerLevel) & ", @PlayerCategory, " & IIf(lIsStar, "True", "False") & ", " &

@@ -133,8 +133,8 @@ Partial Module db
                         sCreatedDate)
                     PlayerCollection.Add(oPlayer)
                 End While
-                readerDb.Close()
             End If
+            readerDb.Close()
         Catch ex As Exception
             MsgBox("Error whilst trying to fetch players for " & Trim(sTeamName), MsgBoxStyle.Exclamation, sProgTitle)
         End Try
@@ -163,6 +163,7 @@ Partial Module db
             cmdDb.CommandText = sSql
             readerDb = cmdDb.ExecuteReader()
             lDbSSDoesPlayerExist = readerDb.HasRows
+            readerDb.Close()
         Catch ex As Exception
             Dim sMsg As String = "An error occurred whilst checking existence of player '" & Trim(sPlayerName) &
                     "' in the team '" & Trim(sTeamName) & "'" & vbCrLf & vbCrLf &
@@ -185,6 +186,7 @@ Partial Module db
             cmdDb = sqlCon.CreateCommand()
             cmdDb.CommandText = sSql
             readerDb = cmdDb.ExecuteReader()
+            readerDb.Close()
         Catch ex As Exception
             sMsg = "An error occurred whilst deleting events associated with player '" & Trim(sPlayerName) &
                     "'" & vbCrLf & vbCrLf &
@@ -197,6 +199,7 @@ Partial Module db
             cmdDb = sqlCon.CreateCommand()
             cmdDb.CommandText = sSql
             readerDb = cmdDb.ExecuteReader()
+            readerDb.Close()
         Catch ex As Exception
             sMsg = "An error occurred whilst deleting the player '" & Trim(sPlayerName) &
                    "'" & vbCrLf & vbCrLf &
@@ -234,8 +237,10 @@ Partial Module db
                 cmdDb.CommandText = sSql
                 cmdDb.Parameters.AddWithValue("@ID", oPlayer.sID)
                 readerDb = cmdDb.ExecuteReader()
+                readerDb.Close()
             Catch ex As Exception
                 MsgBox("An error occurred whilst updating events for the player '" & Trim(oPlayer.sName) & "'", MsgBoxStyle.Exclamation, sProgTitle)
+                Return False
             End Try
         End If
 
@@ -266,6 +271,7 @@ Partial Module db
             readerDb.Close()
         Catch ex As Exception
             MsgBox("An error occurred whilst updating the player '" & Trim(oPlayer.sName) & "'", MsgBoxStyle.Exclamation, sProgTitle)
+            Return False
         End Try
         Return True
     End Function
@@ -421,6 +427,7 @@ Partial Module db
                 readerDb.Close()
                 Exit Sub
             End If
+            readerDb.Close()
         Catch ex As Exception
             MsgBox("An Error occurred whilst trying to locate existing showmatch date record", MsgBoxStyle.Exclamation, sProgTitle)
         End Try

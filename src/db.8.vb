@@ -118,6 +118,7 @@ Partial Module db
         command.Parameters.AddWithValue("@league", sLeagueKey)
         If sArea <> "ALL" Then command.Parameters.AddWithValue("@area", sArea)
         reader = command.ExecuteReader
+        reader.Close()
         ldbPurge = True
 
         sSQL = "DELETE FROM Players WHERE SUBSTR(Players.PLAYERID, 1, 3) = @league "
@@ -130,6 +131,7 @@ Partial Module db
         If sArea <> "ALL" Then command.Parameters.AddWithValue("@area", sArea)
         command.Parameters.AddWithValue("@purgedate", sPurgeDate)
         reader = command.ExecuteReader
+        reader.Close()
         ldbPurge = True
 
     End Function
@@ -155,7 +157,7 @@ Partial Module db
         sTeamID = CheckSqlString(sTeamID)
 
         'First delete all the events for all the players in the team
-        sSQL = "DELETE from Events WHERE Events.PlayerID like '%" & sTeamID & "%'"
+        sSQL = "DELETE from Events WHERE Events.PlayerID like '" & sTeamID & "%'"
         Try
             command = sqlCon.CreateCommand
             command.CommandText = sSQL

@@ -186,6 +186,7 @@ Partial Public Class fSuperSnooper
         ' Captured before the dialog result overwrites sTeam, so the update can still locate the
         ' row under the team it was filed under.
         Dim sOldTeam As String = player.sTeam
+        Dim lUpdated As Boolean = False
 
         Dim fEditPlayer As New fSSEditPlayer
         With fEditPlayer
@@ -193,7 +194,7 @@ Partial Public Class fSuperSnooper
             For Each team In cboTeam.Items
                 .cboTeam.Items.Add(team)
             Next
-            .cboTeam.SelectedIndex = .cboTeam.FindString(cboTeam.SelectedItem)
+            .cboTeam.SelectedIndex = .cboTeam.FindStringExact(cboTeam.SelectedItem)
             .txtPlayerName.Text = Trim(player.sName)
             ' The Tag keeps the original padded name, unlike the trimmed text shown in the box.
             .txtPlayerName.Tag = player.sName  '### Pass the initial player name in the name box's tag
@@ -249,7 +250,8 @@ Partial Public Class fSuperSnooper
             End With
 
 
-            If db.lDbSSUpdatePlayer(player, sOldTeam) Then
+            lUpdated = db.lDbSSUpdatePlayer(player, sOldTeam)
+            If lUpdated Then
                 ' The player's original area is reloaded first, so his card disappears there or
                 ' shows the new details.
                 Select Case sArea
@@ -308,6 +310,10 @@ Partial Public Class fSuperSnooper
                             If FWs.Count > 0 Then UpdateFWs()
                     End Select
                 End If
+            Else
+                ' The player object holds the values that were not saved, so the team's cards are
+                ' loaded again from the database.
+                chkThisSeason_CheckedChanged(cboTeam, EventArgs.Empty)
             End If
         End If
         ' Both lists have been rebuilt, so the old panel reference and ID no longer point to a
@@ -359,8 +365,8 @@ Partial Public Class fSuperSnooper
 
         Dim sDetail As String
 
-        ' A cancelled dialog edited nothing, so it records no event.
-        If fEditPlayer.Tag = "OK" Then
+        ' A cancelled dialog or a failed update changed nothing, so it records no event.
+        If lUpdated Then
             With fEditPlayer
                 ' Example: age 24, level 10, type MF, a category other than "---", and starred gives
                 ' "Player manually edited 24/10 MF <category> STAR". When the category is "---", the
@@ -373,6 +379,7 @@ Partial Public Class fSuperSnooper
             End With
         End If
         fEditPlayer.Close()
+        fEditPlayer.Dispose()
         fEditPlayer = Nothing
     End Sub
 

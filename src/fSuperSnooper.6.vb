@@ -25,9 +25,9 @@ Partial Public Class fSuperSnooper
                 .cboTeam.Items.Add(item)
             Next
 
-            ' FindString selects the first team whose text starts with the chosen name. The team
-            ' is locked because the player is added to the team picked here.
-            .cboTeam.SelectedIndex = .cboTeam.FindString(CStr(Me.cboTeam.SelectedItem))
+            ' FindStringExact selects the team of that very name. The team is locked because the
+            ' player is added to the team picked here.
+            .cboTeam.SelectedIndex = .cboTeam.FindStringExact(CStr(Me.cboTeam.SelectedItem))
             .cboTeam.Enabled = False
 
             ' Season 3, session 7 shows as "03/07".
