@@ -93,6 +93,7 @@ Module FileOperations
         Dim sPath As String
         Dim sFile As String
         Dim fShowResults As fLoad
+        Dim oNewsroom As Image = Nothing
         Dim iTextBoxes As Integer
         Dim sBestGame As String
         Dim sMessage As String
@@ -119,7 +120,8 @@ Module FileOperations
             If Len(My.Settings.sMyNewsroom) > 0 Then
                 Try
                     If Len(Dir(My.Settings.sMyNewsroom, FileAttribute.Normal)) > 0 Then
-                        fShowResults.BackgroundImage = Image.FromFile(My.Settings.sMyNewsroom)
+                        oNewsroom = Image.FromFile(My.Settings.sMyNewsroom)
+                        fShowResults.BackgroundImage = oNewsroom
                         fShowResults.BackgroundImageLayout = ImageLayout.Stretch
                     End If
                 Catch ex As Exception
@@ -321,11 +323,16 @@ Module FileOperations
                     iMatch += 1
                 Next
             Else
+                ' The desk and the picture read for it are released, so the file is not held.
+                fShowResults.Dispose()
+                If oNewsroom IsNot Nothing Then oNewsroom.Dispose()
                 Return False
             End If
 
         End With
 
+        fShowResults.Dispose()
+        If oNewsroom IsNot Nothing Then oNewsroom.Dispose()
         fShowResults = Nothing
 
         Return True

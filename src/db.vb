@@ -53,7 +53,8 @@ Partial Module db
 
         Dim sSQL As String
 
-        sSQL = "CREATE TABLE IF NOT EXISTS TeamStats ( " & _
+        ' auto_vacuum only takes effect before the first table is created, so it is set here.
+        sSQL = "PRAGMA auto_vacuum = FULL; CREATE TABLE IF NOT EXISTS TeamStats ( " & _
               "ID                VARCHAR (30)  PRIMARY KEY, " & _
               "League            VARCHAR (3)," & _
               "SeasonNo          INTEGER," & _
@@ -115,15 +116,6 @@ Partial Module db
         Catch ex As Exception
             MsgBox("Error creating stats index. " & Err.Description, MsgBoxStyle.Exclamation, sProgTitle)
         End Try
-        'set autovaccum
-        Try
-            ' This reuses the command object from the index step rather than creating a new one.
-            sSQL = "PRAGMA auto_vacuum = FULL;"
-            sqlCommand.CommandText = sSQL
-            sqlCommand.ExecuteNonQuery()
-        Catch ex As Exception
-            MsgBox("Error turning on auto-vacuum mode. " & Err.Description, MsgBoxStyle.Exclamation, sProgTitle)
-        End Try
 
         ' Additional table for daily entries - table key created from the leagueID value + the date_time 
         ' DB table created but not populated until user runs first Super Snooper instance.
@@ -159,10 +151,10 @@ Partial Module db
         ' Check if table exists
 
         lSuperSnooperCreated = False
-        ' The Teams table is the marker for the Super-Snooper tables. If it exists, the function
-        ' returns True here and skips the Players, Events and index steps, including their enable
-        ' message.
-        sSQL = "SELECT name FROM sqlite_master WHERE type='table' AND name='Teams';"
+        ' The Events table, created after Teams and Players, is the marker for the Super-Snooper
+        ' tables. If it exists, the function returns True here and skips the table and index
+        ' steps, including their enable message.
+        sSQL = "SELECT name FROM sqlite_master WHERE type='table' AND name='Events';"
 
         Try
             sqlCommand = sqlCon.CreateCommand()
@@ -170,11 +162,13 @@ Partial Module db
             sqlDR = sqlCommand.ExecuteReader()
 
             If sqlDR.HasRows Then
+                sqlDR.Close()
                 dbCreate = True
                 lSuperSnooperCreated = True
                 lSuperSnooperAvailable = True
                 Exit Function
             End If
+            sqlDR.Close()
         Catch ex As Exception
             ' A failed check is only reported. Setup continues and tries to create the tables,
             ' which IF NOT EXISTS makes harmless if they are present.
@@ -290,7 +284,7 @@ Partial Module db
             MsgBox("Error creating players index. " & Err.Description, MsgBoxStyle.Exclamation, sProgTitle)
         End Try
 
-        ' This point is reached only when the Teams table was absent at the marker check, so the
+        ' This point is reached only when the Events table was absent at the marker check, so the
         ' message shows once per database.
         MsgBox("SuperSnooper enabled!", MsgBoxStyle.Information, sProgTitle)
 

@@ -9,7 +9,7 @@ Public Class fLoad
 
     Private Sub fLoad_Activated(sender As Object, e As EventArgs) Handles Me.Activated
         ' Clearing the flag restarts the welcome sequence at message 2 each time the form is
-        ' activated.
+        ' activated; the first step hides any later message.
         sLastDetail = ""
 
     End Sub
@@ -27,15 +27,17 @@ Public Class fLoad
 
         ' Both an unset array and a zero-length one (upper bound -1) mean no teams.
         If aMyTeams Is Nothing Then                                                         'no teams found - nothing to watch!
-            MsgBox("ERROR: Unfortunately you haven't yet set-up any teams - please go to 'Options' and add your teams.)", MsgBoxStyle.OkCancel, sProgTitle)
+            MsgBox("ERROR: Unfortunately you haven't yet set-up any teams - please go to 'Options' and add your teams.)", MsgBoxStyle.Exclamation, sProgTitle)
             Exit Sub
         ElseIf aMyTeams.GetUpperBound(0) = -1 Then
-            MsgBox("ERROR: Unfortunately you haven't yet set-up any teams - please go to 'Options' and add your teams.)", MsgBoxStyle.OkCancel, sProgTitle)
+            MsgBox("ERROR: Unfortunately you haven't yet set-up any teams - please go to 'Options' and add your teams.)", MsgBoxStyle.Exclamation, sProgTitle)
             Exit Sub
         End If
 
         ' The list uses MultiSimple selection, so each SelectedIndex assignment adds to the
         ' selection rather than replacing it, and every match for every team stays selected.
+        ' The user's own selection is cleared first.
+        lstMatches.ClearSelected()
         For iTeam = 0 To aMyTeams.GetUpperBound(0)                                      'step through list of teams
             For iMatchIndex = 0 To lstMatches.Items.Count - 1                           'step through list of matches
                 ' InStr is a plain substring test, so a team name contained in a longer name also
@@ -75,6 +77,9 @@ Public Class fLoad
         If sLastDetail = "" Then                        'first time
             labWelcome2.Visible = True                  'show welcome msg 2
             labWelcome1.Visible = False
+            ' A restart on activation leaves a later message up, which goes too.
+            labWelcome3.Visible = False
+            labWelcome4.Visible = False
 
             My.Application.DoEvents()
             sLastDetail = "labWelcome2"                 'set this flag

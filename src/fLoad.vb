@@ -18,7 +18,7 @@ Public Class fLoad
     Private Sub btnMyMatches_Click(sender As Object, e As EventArgs) Handles btnMyMatches.Click
         Dim i, j As Integer
         If aMyTeams Is Nothing Then
-            MsgBox("ERROR: Unfortunately you haven't yet set-up any teams - please go to 'Options' and add your teams.)", MsgBoxStyle.OkCancel, sProgTitle)
+            MsgBox("ERROR: Unfortunately you haven't yet set-up any teams - please go to 'Options' and add your teams.)", vbExclamation, sProgTitle)
             Exit Sub
         End If
         If UBound(aMyTeams) = -1 Then
@@ -26,7 +26,8 @@ Public Class fLoad
             Exit Sub
         End If
         ' The match is a case-insensitive substring search. In MultiSimple mode, setting
-        ' SelectedIndex adds the line to any selection the user already made.
+        ' SelectedIndex adds to the selection, so the user's own selection is cleared first.
+        lstMatches.ClearSelected()
         For i = 0 To UBound(aMyTeams)
             For j = 0 To lstMatches.Items.Count - 1
                 If InStr(lstMatches.Items(j), aMyTeams(i), CompareMethod.Text) > 0 Then lstMatches.SelectedIndex = j
@@ -61,6 +62,9 @@ Public Class fLoad
         If sLastDetail = "" Then
             labWelcome2.Visible = True
             labWelcome1.Visible = False
+            ' A restart on activation leaves a later message up, which goes too.
+            labWelcome3.Visible = False
+            labWelcome4.Visible = False
             My.Application.DoEvents()
             sLastDetail = "labWelcome2"
         ElseIf sLastDetail = "labWelcome2" Then

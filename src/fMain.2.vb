@@ -702,6 +702,9 @@ Public Class fMain
 
         Next 'next line
 
+        ' A pause or skip asked for in the shoot-out or on the final whistle ends with this match.
+        lPauseRequested = False
+        lSkipRequested = False
         lWatchingMatch = False
 
     End Function
@@ -719,10 +722,10 @@ Public Class fMain
         Dim iHomeScore As Integer, iAwayScore As Integer, iNoShots As Integer
 
         'defaults
-        iLongDelay = 750
+        Dim iLongDelay As Integer = 750
 
-        ' iLongDelay, set to 750 just above, is the form-wide field, so matches played after a
-        ' shoot-out also use 750 ms and earlier speed changes no longer apply.
+        ' This iLongDelay is the shoot-out's own, so the form-wide delay, and the speed changes
+        ' made to it, still apply to the matches played after a shoot-out.
         iHomeScore = 0
         iAwayScore = 0
         iNoShots = 0
@@ -838,7 +841,7 @@ Public Class fMain
                         Case "Saved"
                             sMsg = "The keeper has saved the penalty!!!!"
                         Case Else
-
+                            sMsg = "What happened?"
                     End Select
                 Else
                     'home team
@@ -1166,6 +1169,8 @@ Public Class fMain
         'First Unzip the zip file
         If UnzipLeagueFile(sFilename) Then
             lFileLoaded = True
+        Else
+            Exit Sub
         End If
 
         'Now load the files into the program
@@ -1253,6 +1258,7 @@ Public Class fMain
         End If
 
         'Dispose
+        FilesForm.Dispose()
         FilesForm = Nothing
 
     End Sub
@@ -1351,6 +1357,7 @@ Public Class fMain
         End With
 
         'Dispose
+        OptionsForm.Dispose()
         OptionsForm = Nothing
 
     End Sub

@@ -678,6 +678,7 @@ Public Class fMain
                         Case "Saved"
                             sText = "The keeper has saved the penalty!!!!"
                         Case Else
+                            sText = "What happened?"
                     End Select
                 Else
                     Select Case sResult
@@ -913,6 +914,8 @@ Public Class fMain
         If UnzipLeagueFile(sFile) Then
             lFileLoaded = True
             If lStatsAvailable Then RecordSeason()
+        Else
+            Exit Sub
         End If
         ' The parse is only started if no earlier one is still running.
         If Not BackgroundWorker1.IsBusy Then
@@ -1010,6 +1013,7 @@ Public Class fMain
             oFiles.ShowDialog()
         End If
         oFiles.Close()
+        oFiles.Dispose()
         oFiles = Nothing
     End Sub
 
@@ -1084,6 +1088,7 @@ Public Class fMain
             FuncSetColours()
         End With
         oOptions.Close()
+        oOptions.Dispose()
         oOptions = Nothing
     End Sub
 

@@ -126,12 +126,10 @@ Public Class fOptions
     Private Sub btnScoreboardBackground_Click(sender As Object, e As EventArgs) Handles btnScoreboardBackground.Click
 
         With ColorDialog1
-            ' The dialog result is not checked. On Cancel the dialog still holds the saved colour
-            ' set here, so the preview goes back to the last saved colour and any unsaved pick is
-            ' lost.
+            ' Only OK takes the colour, so Cancel leaves the preview, and any earlier unsaved pick,
+            ' as it was.
             .Color = My.Settings.ScoreboardColour()
-            .ShowDialog()
-            LabScoreboard.BackColor = .Color
+            If .ShowDialog() = DialogResult.OK Then LabScoreboard.BackColor = .Color
         End With
 
     End Sub
@@ -139,48 +137,42 @@ Public Class fOptions
     Private Sub btnScoreboardFont_Click(sender As Object, e As EventArgs) Handles btnScoreboardFont.Click
         With ColorDialog1
             .Color = My.Settings.ScoreboardFontColour
-            .ShowDialog()
-            LabScoreboard.ForeColor = .Color
+            If .ShowDialog() = DialogResult.OK Then LabScoreboard.ForeColor = .Color
         End With
     End Sub
 
     Private Sub btnClockFont_Click(sender As Object, e As EventArgs) Handles btnClockFont.Click
         With ColorDialog1
             .Color = My.Settings.ClockFontColour
-            .ShowDialog()
-            labClock.ForeColor = .Color
+            If .ShowDialog() = DialogResult.OK Then labClock.ForeColor = .Color
         End With
     End Sub
 
     Private Sub btnUnhighlightedEvent_Click(sender As Object, e As EventArgs) Handles btnUnhighlightedEvent.Click
         With ColorDialog1
             .Color = My.Settings.UnHighlightedFontColour
-            .ShowDialog()
-            labUnhighlighted.ForeColor = .Color
+            If .ShowDialog() = DialogResult.OK Then labUnhighlighted.ForeColor = .Color
         End With
     End Sub
 
     Private Sub btnHighlightedEvent_Click(sender As Object, e As EventArgs) Handles btnHighlightedEvent.Click
         With ColorDialog1
             .Color = My.Settings.HighlightedFontColour
-            .ShowDialog()
-            labHighlighted.ForeColor = .Color
+            If .ShowDialog() = DialogResult.OK Then labHighlighted.ForeColor = .Color
         End With
     End Sub
 
     Private Sub btnStatBoxColour_Click(sender As Object, e As EventArgs) Handles btnStatBoxColour.Click
         With ColorDialog1
             .Color = My.Settings.StatBoxColour
-            .ShowDialog()
-            labStatBox.BackColor = .Color
+            If .ShowDialog() = DialogResult.OK Then labStatBox.BackColor = .Color
         End With
     End Sub
 
     Private Sub btnStatBoxFont_Click(sender As Object, e As EventArgs) Handles btnStatBoxFont.Click
         With ColorDialog1
             .Color = My.Settings.StatBoxFontColour
-            .ShowDialog()
-            labStatBox.ForeColor = .Color
+            If .ShowDialog() = DialogResult.OK Then labStatBox.ForeColor = .Color
         End With
     End Sub
 
@@ -196,13 +188,13 @@ Public Class fOptions
     End Sub
 
     ''' <summary>
-    ''' Shared by all four delay boxes. Any key that is not a digit is swallowed, so typing only
-    ''' ever adds digits. Pasted text skips KeyPress and is caught by the TextChanged handlers
-    ''' instead.
+    ''' Shared by all four delay boxes. Any key that is not a digit or Backspace is swallowed, so
+    ''' typing only ever adds or removes digits. Pasted text skips KeyPress and is caught by the
+    ''' TextChanged handlers instead.
     ''' </summary>
     Private Sub txtShortDelay_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtLongDelay.KeyPress, txtShortDelay.KeyPress, txtPenaltyDelay.KeyPress, txtNewsDeskDelay.KeyPress
         'This event should precede the TextChanged 
-        e.Handled = Not Char.IsDigit(e.KeyChar)
+        e.Handled = Not (Char.IsDigit(e.KeyChar) Or e.KeyChar = ControlChars.Back)
 
 
     End Sub
@@ -262,14 +254,14 @@ Public Class fOptions
     End Sub
 
     ''' <summary>
-    ''' Enabled as soon as the list holds any team.
+    ''' Enabled while a team is selected in the list.
     ''' </summary>
     Private Sub lstTeams_Click(sender As Object, e As EventArgs) Handles lstTeams.Click
 
         '//  Allow buttons depending on status of list
         '//  If the list has some items selected then allowdeletes etc.
-        btnEdit.Enabled = If(lstTeams.Items.Count > 0, True, False)
-        btnDelete.Enabled = If(lstTeams.Items.Count > 0, True, False)
+        btnEdit.Enabled = If(lstTeams.SelectedIndex > -1, True, False)
+        btnDelete.Enabled = If(lstTeams.SelectedIndex > -1, True, False)
 
     End Sub
 
@@ -310,6 +302,8 @@ Public Class fOptions
         '//-----------------------------------------------------------------
         Resp = MsgBox("Are you sure you want to delete the team '" & lstTeams.SelectedItem & "'?", MsgBoxStyle.YesNo, sProgTitle)
         If Resp = vbYes Then lstTeams.Items.RemoveAt(lstTeams.SelectedIndex)
+        ' The deleted team was the selection, so Edit and Delete go off with it.
+        lstTeams_Click(sender, e)
 
     End Sub
 
@@ -360,8 +354,8 @@ Public Class fOptions
         My.Settings.sMyBackground = sFileName
         My.Settings.Save()
 
-        '//  Refresh the background image from the file
-        fMain.BackgroundImage = Image.FromFile(sFileName)
+        '//  The main screen shows the picture already read for picDemo.
+        fMain.BackgroundImage = picDemo.BackgroundImage
         fMain.BackgroundImageLayout = ImageLayout.Stretch
 
 
@@ -397,7 +391,7 @@ Public Class fOptions
 
         '//  Update the picDemo2 image.
         picDemo2.BackgroundImage = Image.FromFile(sFileName)
-        picMainScreen.BackgroundImageLayout = ImageLayout.Stretch
+        picDemo2.BackgroundImageLayout = ImageLayout.Stretch
 
         '//  Save the background as sMyNewsroom in the settings file
         '//  This will get automatically loaded if it exists.
@@ -445,6 +439,8 @@ Public Class fOptions
                     End If
                 Catch ex As Exception
                     MsgBox("An error occurred whilst trying to re-open/recreate the database. The error was (" & Str(Err.Number) & ") " & Err.Description, MsgBoxStyle.Exclamation, sProgTitle)
+                    ' The copy failed, so the database is opened again where it was.
+                    lStatsAvailable = dbCreate()
                 End Try
 
             End If
@@ -469,6 +465,7 @@ Public Class fOptions
                 My.Computer.FileSystem.CreateDirectory(sDest)
             Catch ex As Exception
                 MsgBox("Unable to make backup folder. Error (" & Trim(Str(Err.Number)) & " ) " & Err.Description, MsgBoxStyle.OkOnly)
+                lStatsAvailable = dbCreate()
                 Exit Sub
             End Try
         End If
@@ -482,6 +479,7 @@ Public Class fOptions
                 Kill(sDest)
             Catch ex As Exception
                 MsgBox("Unable to make delete old backup file. Error (" & Trim(Str(Err.Number)) & " ) " & Err.Description, MsgBoxStyle.OkOnly)
+                lStatsAvailable = dbCreate()
                 Exit Sub
             End Try
         End If
@@ -490,9 +488,11 @@ Public Class fOptions
             FileCopy(sSource, sDest)
         Catch ex As Exception
             MsgBox("An error occurred whilst creatng backup of database. The error was (" & Str(Err.Number) & ") " & Err.Description, MsgBoxStyle.Exclamation, sProgTitle)
+            lStatsAvailable = dbCreate()
+            Exit Sub
         End Try
 
-        ' Reopened after the copy whether or not the copy succeeded.
+        ' Reopened after the copy.
         lStatsAvailable = dbCreate()
 
         MsgBox("Back file created ('" & Path.GetFileName(sDest) & "')", MsgBoxStyle.Information, sProgTitle)

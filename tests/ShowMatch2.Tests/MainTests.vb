@@ -105,6 +105,8 @@ Public Class MainTests
         Assert.Equal("", oMain.labAwayScorers.Text)
         Assert.Contains("P.BROWN", oMain.labAwayBooking.Text)
         Assert.Contains("T.GREEN", oMain.labHomeInjured.Text)
+        ' On target but not scored: ROVERS none of their 1, UNITED both of their 2.
+        Assert.Contains(vbCrLf & "  0% | 100%" & vbCrLf, oMain.labStat2.Text)
         Assert.False(lWatchingMatch)
     End Sub
 
@@ -125,6 +127,28 @@ Public Class MainTests
         Assert.Equal("CITY 1 : 3 ATHLETIC", oMain.labScore.Text)
         CallPrivate(oMain, "lWatchThisMatch", 0)
         Assert.Equal("ROVERS 1 : 0 UNITED", oMain.labScore.Text)
+    End Sub
+
+    ''' <summary>A zip that cannot be unzipped ends the Load there, with its one message and no news desk.</summary>
+    <Fact>
+    Public Sub Load_StopsWhenTheZipCannotBeUnzipped()
+        NewHome()
+        Dim oMain As fMain = MainForm()
+        lFileLoaded = False
+        Dim sZip As String = MakeZip("shomes07.zip", #2026-03-02#, aSession07)
+        File.WriteAllText(sZip, "not a zip")
+        Dim lDeskShown As Boolean = False
+        ChooseFile(sZip)
+        Answer(Of fLoad)(Sub(f)
+                             lDeskShown = True
+                             ClickOn(f.btnAllMatches)
+                         End Sub)
+        aMessages.Clear()
+        ClickOn(oMain.picLoad)
+        Assert.False(lDeskShown)
+        Assert.False(oMain.BackgroundWorker1.IsBusy)
+        Assert.Single(aMessages)
+        Assert.StartsWith("ERROR: Unable to unzip", aMessages(0))
     End Sub
 
     <Fact>
@@ -163,5 +187,25 @@ Public Class MainTests
         Assert.Equal(7, iNoLines)
         Assert.True(lWeekendMode)
         Assert.True(Global.ShowMatch2.My.MySettings.Default.lWeekendMode)
+    End Sub
+
+    ''' <summary>Deleting a team takes the selection, and Edit and Delete go off with it.</summary>
+    <Fact>
+    Public Sub Settings_DeletingATeamTurnsEditAndDeleteOff()
+        NewHome()
+        aMyTeams = {"CITY", "ROVERS"}
+        Dim aEnabled As New List(Of Boolean)
+        Answer(Of fOptions)(Sub(f)
+                                f.lstTeams.SelectedIndex = 0
+                                ClickOn(f.lstTeams)
+                                aEnabled.AddRange({f.btnEdit.Enabled, f.btnDelete.Enabled})
+                                sMsgBoxAnswer = "Yes"
+                                ClickOn(f.btnDelete)
+                                aEnabled.AddRange({f.btnEdit.Enabled, f.btnDelete.Enabled})
+                                ClickOn(f.btnOK)
+                            End Sub)
+        ClickOn(MainForm().picSettings)
+        Assert.Equal({True, True, False, False}, aEnabled)
+        Assert.Equal({"ROVERS"}, aMyTeams)
     End Sub
 End Class

@@ -35,6 +35,26 @@ Public Class SettingsTests
         Assert.Equal(4L, MainTests.Query("SELECT COUNT(*) FROM TeamStats")(0)(0))
     End Sub
 
+    ''' <summary>A move to a folder that cannot take the copy leaves the database open where it was.</summary>
+    <Fact>
+    Public Sub Settings_AFailedMoveKeepsTheDatabaseOpen()
+        Dim sFolder As String = NewHome()
+        MainTests.LoadSession(MakeZip("shomes07.zip", #2026-03-02#, aSession07))
+        Answer(Of fOptions)(Sub(f)
+                                Answer(Of Form)(Sub(d)
+                                                    f.FolderBrowserDialog1.SelectedPath = Path.Combine(sFolder, "gone")
+                                                    d.Controls.OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick()
+                                                End Sub)
+                                ClickOn(f.labDbFileLocation)
+                                ClickOn(f.btnOK)
+                            End Sub)
+        ClickOn(MainForm().picSettings)
+        Assert.StartsWith("An error occurred", aMessages.Last())
+        Assert.Equal(sFolder, sDBFileLocation)
+        Assert.True(lStatsAvailable)
+        Assert.Equal(4L, MainTests.Query("SELECT COUNT(*) FROM TeamStats")(0)(0))
+    End Sub
+
     <Fact>
     Public Sub NewsDesk_ShowsItsPictureTheBestMatchAndNoOtherFiles()
         NewHome()
@@ -45,14 +65,15 @@ Public Class SettingsTests
         Global.ShowMatch2.My.MySettings.Default.sMyBackground = ""
         Global.ShowMatch2.My.MySettings.Default.sMyNewsroom = sPicture
         Assert.True(UnzipLeagueFile(MakeZip("shomes07.zip", #2026-03-02#, aSession07)))
-        Dim oDesk As fLoad = Nothing
+        Dim oDesk As fLoad = Nothing, oPictureSize As Size
         Answer(Of fLoad)(Sub(f)
                              oDesk = f
+                             oPictureSize = f.BackgroundImage.Size
                              ClickOn(f.btnAllMatches)
                          End Sub)
         LIoOpenDisplay(False)
         Global.ShowMatch2.My.MySettings.Default.sMyNewsroom = ""
-        Assert.Equal(New Size(7, 5), oDesk.BackgroundImage.Size)
+        Assert.Equal(New Size(7, 5), oPictureSize)
         Assert.Equal("Best Match : ROVERS vs UNITED", oDesk.labBestMatch.Text)
         Assert.Equal("0 other files", oDesk.labOther.Text)
         Assert.Equal(Color.FromArgb(200, 60, 60), CType(oDesk.picOther.BackgroundImage, Bitmap).GetPixel(0, 0))
