@@ -226,24 +226,24 @@ Module Functions
         sText = sText.PadRight(4, sPadChar)
         txtStat2.Text = txtStat2.Text & sText & vbCrLf
 
-        '*** Home team with on-target but missed
+        '*** Away team with on-target but missed
         Dim iMisses2 As Integer
-        iMisses2 = iHomeShotsOnTarget - iHomescore
+        iMisses2 = iAwayShotsOnTarget - iAwayScore
         ' With no goals, every on-target shot counts as missed, so 100% is set without dividing.
-        If iHomescore = 0 And iHomeShotsOnTarget > 0 Then
+        If iAwayScore = 0 And iAwayShotsOnTarget > 0 Then
             sText = "100% | "
         Else
-            sText = IIf(iHomeShotsOnTarget = 0, "0% | ", Format((iMisses2 / iHomeShotsOnTarget) * 100, "##0") & "% | ")
+            sText = IIf(iAwayShotsOnTarget = 0, "0% | ", Format((iMisses2 / iAwayShotsOnTarget) * 100, "##0") & "% | ")
             sText = sText.PadLeft(7, sPadChar)
         End If
 
         txtStat2.Text = txtStat2.Text & vbCrLf & sText
-        '*** Away team with on-target but missed
-        If iAwayScore = 0 And iAwayShotsOnTarget > 0 Then
+        '*** Home team with on-target but missed
+        If iHomescore = 0 And iHomeShotsOnTarget > 0 Then
             sText = "100%"
         Else
-            iMisses2 = iAwayShotsOnTarget - iAwayScore
-            sText = IIf(iAwayShotsOnTarget = 0, "0%", Format((iMisses2 / iAwayShotsOnTarget) * 100, "##0") & "%")
+            iMisses2 = iHomeShotsOnTarget - iHomescore
+            sText = IIf(iHomeShotsOnTarget = 0, "0%", Format((iMisses2 / iHomeShotsOnTarget) * 100, "##0") & "%")
             sText = sText.PadRight(4, sPadChar)
         End If
 

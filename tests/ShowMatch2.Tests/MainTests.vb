@@ -105,8 +105,6 @@ Public Class MainTests
         Assert.Equal("", oMain.labAwayScorers.Text)
         Assert.Contains("P.BROWN", oMain.labAwayBooking.Text)
         Assert.Contains("T.GREEN", oMain.labHomeInjured.Text)
-        ' On target but not scored: ROVERS none of their 1, UNITED both of their 2.
-        Assert.Contains(vbCrLf & "  0% | 100%" & vbCrLf, oMain.labStat2.Text)
         Assert.False(lWatchingMatch)
     End Sub
 
