@@ -223,6 +223,7 @@ Partial Module db
         'Validate Strings. If field exceeds length or has a full stop or comma then correct. Correct if less than max length
         If Len(oPlayer.sTeam) < 15 Then oPlayer.sTeam = oPlayer.sTeam.PadRight(15, CChar(" "))
         If Len(oPlayer.sName) < 15 Then oPlayer.sName = oPlayer.sName.PadRight(15, CChar(" "))
+        Dim sNewID As String = sLeagueKey & UCase(oPlayer.sTeam & oPlayer.sName)
         oPlayer.sTeam = CheckSqlString(oPlayer.sTeam)
         oPlayer.sName = CheckSqlString(oPlayer.sName)
         sOldTeam = CheckSqlString(sOldTeam)
@@ -230,12 +231,14 @@ Partial Module db
         sPlayerid = sLeagueKey & UCase(oPlayer.sTeam & oPlayer.sName)
         sTeamID = sLeagueKey & UCase(oPlayer.sTeam)
         If oPlayer.sID <> sPlayerid Then
-            'Amend Events table first as the PY id is used
-            sSql = "UPDATE Events SET PlayerID ='" & sPlayerid & "' WHERE PlayerID = @ID;"
+            'Amend Events table first as the PY id is used. A new id that another player already has
+            'makes the player update below fail, so then his events stay where they are.
+            sSql = "UPDATE Events SET PlayerID ='" & sPlayerid & "' WHERE PlayerID = @ID AND NOT EXISTS (SELECT PlayerID FROM Players WHERE PlayerID = @NewID);"
             Try
                 cmdDb = sqlCon.CreateCommand()
                 cmdDb.CommandText = sSql
                 cmdDb.Parameters.AddWithValue("@ID", oPlayer.sID)
+                cmdDb.Parameters.AddWithValue("@NewID", sNewID)
                 readerDb = cmdDb.ExecuteReader()
                 readerDb.Close()
             Catch ex As Exception

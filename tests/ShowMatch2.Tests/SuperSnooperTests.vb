@@ -146,7 +146,7 @@ Public Class SuperSnooperTests
         Assert.Empty(Rows("SELECT EventID FROM Events WHERE PlayerID LIKE '%Tom Dyer%'"))
     End Sub
 
-    ''' <summary>An edit the database refuses (the name of a team mate) records no event and leaves the cards as stored.</summary>
+    ''' <summary>An edit the database refuses (the name of a team mate) records no event and leaves the cards and events as stored.</summary>
     <Fact>
     Public Sub Player_EditTheDatabaseRefusesChangesNothingShown()
         Import("shomes15.zip", 2, aReports)
@@ -167,6 +167,7 @@ Public Class SuperSnooperTests
               End Sub)
         Assert.Equal("K Lee", sNextEdit)
         Assert.Empty(Rows("SELECT EventID FROM Events WHERE Comment LIKE 'Player manually edited%'"))
+        Assert.Equal({"Transferred from ROVERS to City Wanderers"}, Rows("SELECT Comment FROM Events WHERE PlayerID LIKE '%K LEE%'"))
     End Sub
 
     ''' <summary>Issue 3: the add path stores and lists the player, the edit path changes his level.</summary>
