@@ -302,7 +302,7 @@ Public Class fOptions
         '//-----------------------------------------------------------------
         Resp = MsgBox("Are you sure you want to delete the team '" & lstTeams.SelectedItem & "'?", MsgBoxStyle.YesNo, sProgTitle)
         If Resp = vbYes Then lstTeams.Items.RemoveAt(lstTeams.SelectedIndex)
-        ' The deleted team was the selection, so Edit and Delete go off with it.
+        ' Edit and Delete follow the selection, which a deleted team takes with it.
         lstTeams_Click(sender, e)
 
     End Sub
