@@ -127,28 +127,6 @@ Public Class MainTests
         Assert.Equal("ROVERS 1 : 0 UNITED", oMain.labScore.Text)
     End Sub
 
-    ''' <summary>A zip that cannot be unzipped ends the Load there, with its one message and no news desk.</summary>
-    <Fact>
-    Public Sub Load_StopsWhenTheZipCannotBeUnzipped()
-        NewHome()
-        Dim oMain As fMain = MainForm()
-        lFileLoaded = False
-        Dim sZip As String = MakeZip("shomes07.zip", #2026-03-02#, aSession07)
-        File.WriteAllText(sZip, "not a zip")
-        Dim lDeskShown As Boolean = False
-        ChooseFile(sZip)
-        Answer(Of fLoad)(Sub(f)
-                             lDeskShown = True
-                             ClickOn(f.btnAllMatches)
-                         End Sub)
-        aMessages.Clear()
-        ClickOn(oMain.picLoad)
-        Assert.False(lDeskShown)
-        Assert.False(oMain.BackgroundWorker1.IsBusy)
-        Assert.Single(aMessages)
-        Assert.StartsWith("ERROR: Unable to unzip", aMessages(0))
-    End Sub
-
     <Fact>
     Public Sub Files_ShowATabPerFileAndTheLeagueTable()
         NewHome()

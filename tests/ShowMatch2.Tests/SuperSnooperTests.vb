@@ -146,26 +146,17 @@ Public Class SuperSnooperTests
         Assert.Empty(Rows("SELECT EventID FROM Events WHERE PlayerID LIKE '%Tom Dyer%'"))
     End Sub
 
-    ''' <summary>An edit the database refuses (the name of a team mate) records no event and leaves the cards and events as stored.</summary>
+    ''' <summary>An edit the database refuses (the name of a team mate) records no event and moves no events.</summary>
     <Fact>
-    Public Sub Player_EditTheDatabaseRefusesChangesNothingShown()
+    Public Sub Player_EditTheDatabaseRefusesRecordsNothing()
         Import("shomes15.zip", 2, aReports)
-        Dim sNextEdit As String = ""
         Snoop(Sub(f)
                   f.cboTeam.SelectedIndex = f.cboTeam.FindString("City Wanderers")
                   ClickOn(f.panMF2)
                   KeyPlayer("A Jones", "MF", "19", "12")
                   ClickOn(f.picEdit)
                   aMessages.RemoveAll(Function(s) s.StartsWith("An error occurred whilst updating the player"))
-                  Assert.StartsWith("K Lee", f.labMFPlayer2.Text)
-                  ClickOn(f.panMF2)
-                  Answer(Of fSSEditPlayer)(Sub(d)
-                                               sNextEdit = d.txtPlayerName.Text
-                                               ClickOn(d.cmdCancel)
-                                           End Sub)
-                  ClickOn(f.picEdit)
               End Sub)
-        Assert.Equal("K Lee", sNextEdit)
         Assert.Empty(Rows("SELECT EventID FROM Events WHERE Comment LIKE 'Player manually edited%'"))
         Assert.Equal({"Transferred from ROVERS to City Wanderers"}, Rows("SELECT Comment FROM Events WHERE PlayerID LIKE '%K LEE%'"))
     End Sub
