@@ -97,12 +97,12 @@ Public Class fMain
         Dim lHomeTeamScored As Boolean
         Dim sAwayTeam As String
         Dim sPlayer As String
-        Dim iStat1 As Integer, iStat2 As Integer, iStat3 As Integer, iStat4 As Integer, iPoss1 As Integer, iPoss2 As Integer
+        Dim iHomeShots As Integer, iAwayShots As Integer, iHomeShotsOnTarget As Integer, iAwayShotsOnTarget As Integer, iHomePossession As Integer, iAwayPossession As Integer
         ' -1 means the stats bar must be redrawn after the current line. Starting at -1 draws it
         ' for the first shown line.
         Dim iFlagLastGoal As Integer = -1
         Dim lPenalties As Boolean
-        Dim lBookingBooking As Boolean, lOffBooking As Boolean
+        Dim lBooking As Boolean, lOffence As Boolean
         Dim lNewScorer As Boolean
         Dim dStart As DateTime, tsWaited As TimeSpan
         Dim aGoalScorers As New List(Of Goal)
@@ -148,13 +148,13 @@ Public Class fMain
         sHomeTeam = Trim(matches(iWatchThisMatch).sHomeTeam)
         sAwayTeam = Trim(matches(iWatchThisMatch).sAwayTeam)
         iHomeScore = 0 'reset home score
-        iStat1 = 0 'Home attacks
-        iStat3 = 0 'Home shots on target
-        iPoss1 = 0 'Home Possession flag
-        iPoss2 = 0 'Away Possession flag
+        iHomeShots = 0 'Home attacks
+        iHomeShotsOnTarget = 0 'Home shots on target
+        iHomePossession = 0 'Home Possession flag
+        iAwayPossession = 0 'Away Possession flag
         iAwayScore = 0
-        iStat2 = 0 'Away attacks
-        iStat4 = 0 'Away shots on target
+        iAwayShots = 0 'Away attacks
+        iAwayShotsOnTarget = 0 'Away shots on target
         iFlagLastGoal = -1 'Clear Score flag
         '*******************************
         sPlayer = ""
@@ -163,8 +163,8 @@ Public Class fMain
         'Set time variables
         iThisTime = 0
         iPrevTime = 0
-        lBookingBooking = False
-        lOffBooking = False
+        lBooking = False
+        lOffence = False
         lPenalties = False
 
         'write all lines to display
@@ -185,8 +185,7 @@ Public Class fMain
                     '''''''''''''''''''''''''''''''
 
                     'Check for deflected shot 
-                    iComma = InStr(sLine, "There's a deflection off")
-                    If iComma > 0 Then
+                    If InStr(sLine, "There's a deflection off") > 0 Then
                         ' Takes the text from column 35 on, with "(OG)" joined without a space,
                         ' e.g. "Smith(OG)".
                         sPlayer = Trim(Mid(sLine, 35)) & "(OG)"
@@ -222,11 +221,11 @@ Public Class fMain
                 If iCurrentLine = 0 Then
                     'What's the possession?
                     If InStr(sLine, sHomeTeam) > 0 Then
-                        iPoss1 = iPoss1 + 1
-                        Call FuncUpdatePosessionBar(Me, iPoss1, iPoss2)
+                        iHomePossession = iHomePossession + 1
+                        Call FuncUpdatePosessionBar(Me, iHomePossession, iAwayPossession)
                     ElseIf InStr(sLine, sAwayTeam) > 0 Then
-                        iPoss2 = iPoss2 + 1
-                        Call FuncUpdatePosessionBar(Me, iPoss1, iPoss2)
+                        iAwayPossession = iAwayPossession + 1
+                        Call FuncUpdatePosessionBar(Me, iHomePossession, iAwayPossession)
                     End If
                 End If
 
@@ -262,10 +261,10 @@ Public Class fMain
                         'indicate which scoreboard we will need to update
                         If InStr(sLine, sHomeTeam) > 0 Then
                             lHomeTeamScored = True
-                            iStat1 = iStat1 + 1
+                            iHomeShots = iHomeShots + 1
                         Else
                             lHomeTeamScored = False
-                            iStat2 = iStat2 + 1
+                            iAwayShots = iAwayShots + 1
                         End If
 
                     ElseIf InStr(sLine, "** There's trouble on the pitch! **") > 0 Then
@@ -275,7 +274,7 @@ Public Class fMain
                     ElseIf InStr(sLine, "** It's ") > 0 Then
                         'Cards for fouls
 
-                        If lBookingBooking Then
+                        If lBooking Then
                             ' Only a "** It's " line that follows a BOOKED or SENT OFF line adds a
                             ' card, and each flag is cleared once used. A line without the home
                             ' name goes to the away side.
@@ -296,9 +295,9 @@ Public Class fMain
                                     labAwayBooking.Text = labAwayBooking.Text & ", " & sPlayer & " (" & Format(iThisTime, "#0") & ") "
                                 End If
                             End If
-                            lBookingBooking = False
+                            lBooking = False
 
-                        ElseIf lOffBooking Then
+                        ElseIf lOffence Then
                             If InStr(sLine, sHomeTeam) > 0 Then
                                 If Len(labHomeOff.Text) = 0 Then
                                     Call FuncDrawCard(Me, labHomeOff.Left, labHomeOff.Top, "Red")
@@ -314,7 +313,7 @@ Public Class fMain
                                     labAwayOff.Text = labAwayOff.Text & ", " & sPlayer & " (" & Format(iThisTime, "#0") & ")"
                                 End If
                             End If
-                            lOffBooking = False
+                            lOffence = False
                         End If
 
                         iDelay = iLongDelay
@@ -366,7 +365,7 @@ Public Class fMain
                         'Set the flag to store the fact that the next ** It's is for a 
                         'booking and not an off.
                         iDelay = iLongDelay
-                        lBookingBooking = True
+                        lBooking = True
 
                     ElseIf InStr(sLine, "A player has been SENT OFF!") > 0 Then
                         'This is just to set up the fact that somebody has been sent off
@@ -374,7 +373,7 @@ Public Class fMain
                         'Set the flag to store the fact that the next ** It's is for an 
                         'off and not a booking.
                         iDelay = iLongDelay
-                        lOffBooking = True
+                        lOffence = True
 
                     ElseIf InStr(sLine, "has been INJURED for") > 0 Then
                         'Display injuries on the screen, but just remember that they were injured
@@ -455,24 +454,24 @@ Public Class fMain
                             iHomeScore = iHomeScore - 1
 
                             'remove from list of goal scorers
-                            Dim n As Integer = 0
-                            For Each m In aGoalScorers
-                                If m.sTeam = sHomeTeam And m.sPlayer = sPlayer Then
+                            Dim iScorerIndex As Integer = 0
+                            For Each oScorer In aGoalScorers
+                                If oScorer.sTeam = sHomeTeam And oScorer.sPlayer = sPlayer Then
                                     ' sMins grows as "(12), (34)", and cutting at the last comma
                                     ' gives "(12)".
-                                    iComma = InStrRev(m.sMins, ",")
+                                    iComma = InStrRev(oScorer.sMins, ",")
                                     If iComma > 0 Then
                                         'just remove last (total) away from it
-                                        m.sMins = Strings.Left(m.sMins, iComma - 1)
+                                        oScorer.sMins = Strings.Left(oScorer.sMins, iComma - 1)
                                     Else
                                         'remove him completely
-                                        aGoalScorers.RemoveAt(n)
+                                        aGoalScorers.RemoveAt(iScorerIndex)
                                     End If
                                     ' Exit For must follow RemoveAt directly, because continuing a
                                     ' For Each over a List after removing from it throws.
                                     Exit For
                                 End If
-                                n = n + 1
+                                iScorerIndex = iScorerIndex + 1
                             Next
 
                         Else
@@ -481,23 +480,23 @@ Public Class fMain
                             iAwayScore = iAwayScore - 1
 
                             'remove from list of goal scorers
-                            Dim n As Integer = 0
-                            For Each m In aGoalScorers
-                                If m.sTeam = sAwayTeam And m.sPlayer = sPlayer Then
+                            Dim iScorerIndex As Integer = 0
+                            For Each oScorer In aGoalScorers
+                                If oScorer.sTeam = sAwayTeam And oScorer.sPlayer = sPlayer Then
                                     'remove the total from end and the last (total) away from it
-                                    iComma = InStrRev(m.sMins, ",")
+                                    iComma = InStrRev(oScorer.sMins, ",")
                                     If iComma > 0 Then
                                         'just remove last (total) away from it
-                                        m.sMins = Strings.Left(m.sMins, iComma - 1)
+                                        oScorer.sMins = Strings.Left(oScorer.sMins, iComma - 1)
                                     Else
                                         'remove him completely
-                                        aGoalScorers.RemoveAt(n)
+                                        aGoalScorers.RemoveAt(iScorerIndex)
                                     End If
                                     ' Same rule as for the home side: leave the loop right after
                                     ' RemoveAt.
                                     Exit For
                                 End If
-                                n = n + 1
+                                iScorerIndex = iScorerIndex + 1
                             Next
 
                         End If
@@ -509,17 +508,17 @@ Public Class fMain
                         labHomeScorers.Text = ""
                         labAwayScorers.Text = ""
 
-                        For Each m In aGoalScorers
-                            If m.sTeam = sHomeTeam Then
+                        For Each oScorer In aGoalScorers
+                            If oScorer.sTeam = sHomeTeam Then
                                 If Len(labHomeScorers.Text) > 0 Then
                                     labHomeScorers.Text = labHomeScorers.Text & ", "
                                 End If
-                                labHomeScorers.Text = labHomeScorers.Text & m.sPlayer & " " & m.sMins
+                                labHomeScorers.Text = labHomeScorers.Text & oScorer.sPlayer & " " & oScorer.sMins
                             Else
                                 If Len(labAwayScorers.Text) > 0 Then
                                     labAwayScorers.Text = labAwayScorers.Text & ", "
                                 End If
-                                labAwayScorers.Text = labAwayScorers.Text & m.sPlayer & " " & m.sMins
+                                labAwayScorers.Text = labAwayScorers.Text & oScorer.sPlayer & " " & oScorer.sMins
                             End If
                         Next
 
@@ -531,9 +530,9 @@ Public Class fMain
                     'saves
                     If InStr(sLine, "It was SAVED by the goalkeeper.") > 0 Then
                         If lHomeTeamScored Then
-                            iStat3 = iStat3 + 1
+                            iHomeShotsOnTarget = iHomeShotsOnTarget + 1
                         Else
-                            iStat4 = iStat4 + 1
+                            iAwayShotsOnTarget = iAwayShotsOnTarget + 1
                         End If
 
                         'indicate to update stats
@@ -546,14 +545,14 @@ Public Class fMain
                         If lHomeTeamScored Then
                             iHomeScore = iHomeScore + 1
                             ' A goal also counts as a shot on target.
-                            iStat3 = iStat3 + 1
+                            iHomeShotsOnTarget = iHomeShotsOnTarget + 1
 
                             'Find the player in the array struct and add to the list of scorers
                             lNewScorer = True
-                            For Each m In aGoalScorers
-                                If m.sTeam = sHomeTeam And m.sPlayer = sPlayer Then
+                            For Each oScorer In aGoalScorers
+                                If oScorer.sTeam = sHomeTeam And oScorer.sPlayer = sPlayer Then
                                     'got him - then add the total
-                                    m.sMins = m.sMins & ", (" & Format(iThisTime, "#0") & ")"
+                                    oScorer.sMins = oScorer.sMins & ", (" & Format(iThisTime, "#0") & ")"
                                     lNewScorer = False
                                     Exit For
                                 End If
@@ -565,14 +564,14 @@ Public Class fMain
 
                         Else
                             iAwayScore = iAwayScore + 1
-                            iStat4 = iStat4 + 1
+                            iAwayShotsOnTarget = iAwayShotsOnTarget + 1
 
                             'Find the player in the array struct and add to the list of scorers
                             lNewScorer = True
-                            For Each m In aGoalScorers
-                                If m.sTeam = sAwayTeam And m.sPlayer = sPlayer Then
+                            For Each oScorer In aGoalScorers
+                                If oScorer.sTeam = sAwayTeam And oScorer.sPlayer = sPlayer Then
                                     'got him - then add the total
-                                    m.sMins = m.sMins & ", (" & Format(iThisTime, "#0") & ")"
+                                    oScorer.sMins = oScorer.sMins & ", (" & Format(iThisTime, "#0") & ")"
                                     lNewScorer = False
                                     Exit For
                                 End If
@@ -590,17 +589,17 @@ Public Class fMain
                         labHomeScorers.Text = ""
                         labAwayScorers.Text = ""
 
-                        For Each m In aGoalScorers
-                            If m.sTeam = sHomeTeam Then
+                        For Each oScorer In aGoalScorers
+                            If oScorer.sTeam = sHomeTeam Then
                                 If Len(labHomeScorers.Text) > 0 Then
                                     labHomeScorers.Text = labHomeScorers.Text & ", "
                                 End If
-                                labHomeScorers.Text = labHomeScorers.Text & m.sPlayer & " " & m.sMins
+                                labHomeScorers.Text = labHomeScorers.Text & oScorer.sPlayer & " " & oScorer.sMins
                             Else
                                 If Len(labAwayScorers.Text) > 0 Then
                                     labAwayScorers.Text = labAwayScorers.Text & ", "
                                 End If
-                                labAwayScorers.Text = labAwayScorers.Text & m.sPlayer & " " & m.sMins
+                                labAwayScorers.Text = labAwayScorers.Text & oScorer.sPlayer & " " & oScorer.sMins
                             End If
                         Next
 
@@ -620,7 +619,7 @@ Public Class fMain
                         'then all four stats are shown
 
                         'Update the stats bar on the screen
-                        Call FuncStats(labStat1, labStat2, iHomeScore, iAwayScore, iStat1, iStat2, iStat3, iStat4, iPoss1, iPoss2)
+                        Call FuncStats(labStat1, labStat2, iHomeScore, iAwayScore, iHomeShots, iAwayShots, iHomeShotsOnTarget, iAwayShotsOnTarget, iHomePossession, iAwayPossession)
 
                         'indicate not to update stats until the next goal
                         iFlagLastGoal = 0
@@ -716,15 +715,15 @@ Public Class fMain
     ''' are only handled at the DoEvents in DisplayLine, and no request flag is checked here.
     ''' </summary>
     Private Sub DisplayPenalties(iLine As Integer, iEnd As Integer, sHomeTeam As String, sAwayTeam As String)
-        Dim sLine As String, sPenalty As String, sOutcome As String
+        Dim sLine As String, sKickingPlayer As String, sOutcome As String
         Dim sScore As String, iColon As Integer
         Dim sMsg As String
         Dim iHomeScore As Integer, iAwayScore As Integer, iNoShots As Integer
 
         'defaults
-        Dim iLongDelay As Integer = 750
+        Dim iPenaltyDelay As Integer = 750
 
-        ' This iLongDelay is the shoot-out's own, so the form-wide delay, and the speed changes
+        ' The shoot-out keeps its own delay, so the form-wide iLongDelay, and the speed changes
         ' made to it, still apply to the matches played after a shoot-out.
         iHomeScore = 0
         iAwayScore = 0
@@ -751,7 +750,7 @@ Public Class fMain
                     sOutcome = "Goal"
                     ' The taker's name is in columns 11 to 25 for scored and missed kicks, and 50
                     ' to 64 for saved ones.
-                    sPenalty = Trim(Mid(sLine, 11, 15))
+                    sKickingPlayer = Trim(Mid(sLine, 11, 15))
 
                     'check for goal
                     sScore = Mid(sLine, 60)
@@ -763,35 +762,35 @@ Public Class fMain
 
                 ElseIf InStr(sLine, "MISSED HIS PENALTY FOR") <> 0 Then
                     sOutcome = "Missed"
-                    sPenalty = Trim(Mid(sLine, 11, 15))
+                    sKickingPlayer = Trim(Mid(sLine, 11, 15))
                 ElseIf InStr(sLine, "GK SAVED PENALTY FOR") <> 0 Then
                     sOutcome = "Saved"
-                    sPenalty = Trim(Mid(sLine, 50, 15))
+                    sKickingPlayer = Trim(Mid(sLine, 50, 15))
                 Else
-                    ' An unrecognised line keeps sPenalty from the previous kick. On the first
+                    ' An unrecognised line keeps sKickingPlayer from the previous kick. On the first
                     ' kick it is Nothing, which Len treats as 0.
                     sOutcome = "Dunno"
                 End If
 
-                If Len(sPenalty) = 0 Then
-                    sPenalty = "AN UKNOWN GUY"
+                If Len(sKickingPlayer) = 0 Then
+                    sKickingPlayer = "AN UKNOWN GUY"
                 End If
 
                 ' An even count means away. Example: on the third kick 3 / 2 = 1.5 against Int 1,
                 ' so it goes to the home side.
                 If iNoShots / 2 = Int(iNoShots / 2) Then
-                    DisplayLine(sPenalty & " steps up to take a penalty for " & Trim(sAwayTeam))
+                    DisplayLine(sKickingPlayer & " steps up to take a penalty for " & Trim(sAwayTeam))
                 Else
-                    DisplayLine(sPenalty & " steps up to take a penalty for " & Trim(sHomeTeam))
+                    DisplayLine(sKickingPlayer & " steps up to take a penalty for " & Trim(sHomeTeam))
                 End If
-                ' With iLongDelay at 750, each step waits 1.5 seconds.
-                Threading.Thread.Sleep(iLongDelay * 2)
+                ' With iPenaltyDelay at 750, each step waits 1.5 seconds.
+                Threading.Thread.Sleep(iPenaltyDelay * 2)
 
                 'decide what he will say
-                If Len(sPenalty) > 1 Then
+                If Len(sKickingPlayer) > 1 Then
                     ' The lines are picked from the second and first letters of the name, so a
                     ' taker always gets the same build-up.
-                    Select Case UCase(Mid(sPenalty, 2, 1))
+                    Select Case UCase(Mid(sKickingPlayer, 2, 1))
                         Case "A", "F", "K", "P", "U", "Z"
                             sMsg = "He looks really confident..."
                         Case "B", "G", "L", "Q", "V"
@@ -810,10 +809,10 @@ Public Class fMain
                 End If
 
                 DisplayLine(sMsg)
-                Threading.Thread.Sleep(iLongDelay * 2)
+                Threading.Thread.Sleep(iPenaltyDelay * 2)
 
                 'Display what's about to happen.
-                Select Case UCase(Mid(sPenalty, 1, 1))
+                Select Case UCase(Mid(sKickingPlayer, 1, 1))
                     Case "A", "B", "C", "D", "E", "F"
                         sMsg = "A short run-up, a little pause, and..."
                     Case "G", "H", "I", "J", "K"
@@ -828,16 +827,16 @@ Public Class fMain
                         sMsg = "And you can see why..."
                 End Select
                 DisplayLine(sMsg)
-                Threading.Thread.Sleep(iLongDelay * 2)
+                Threading.Thread.Sleep(iPenaltyDelay * 2)
 
                 'show what happened.
                 If iNoShots / 2 = Int(iNoShots / 2) Then
                     'away
                     Select Case sOutcome
                         Case "Goal"
-                            sMsg = "GOAL!!! " & sPenalty & " SCORES FOR " & Trim(sAwayTeam) & "!!!"
+                            sMsg = "GOAL!!! " & sKickingPlayer & " SCORES FOR " & Trim(sAwayTeam) & "!!!"
                         Case "Missed"
-                            sMsg = "OH NO - " & sPenalty & " has missed!!!"
+                            sMsg = "OH NO - " & sKickingPlayer & " has missed!!!"
                         Case "Saved"
                             sMsg = "The keeper has saved the penalty!!!!"
                         Case Else
@@ -847,9 +846,9 @@ Public Class fMain
                     'home team
                     Select Case sOutcome
                         Case "Goal"
-                            sMsg = "GOAL!!! " & sPenalty & " SCORES FOR " & Trim(sHomeTeam) & "!!!"
+                            sMsg = "GOAL!!! " & sKickingPlayer & " SCORES FOR " & Trim(sHomeTeam) & "!!!"
                         Case "Missed"
-                            sMsg = "OH NO - " & sPenalty & " has missed!!!"
+                            sMsg = "OH NO - " & sKickingPlayer & " has missed!!!"
                         Case "Saved"
                             sMsg = "The keeper has saved the penalty!!!!"
                         Case Else
@@ -862,7 +861,7 @@ Public Class fMain
 
                 'show the outcome
                 DisplayLine(sMsg)
-                Threading.Thread.Sleep(iLongDelay * 2)
+                Threading.Thread.Sleep(iPenaltyDelay * 2)
 
             End If
 
@@ -873,11 +872,11 @@ Public Class fMain
         'Display whos won on penalties
         sMsg = "It's all over!!"
         DisplayLine(sMsg)
-        Threading.Thread.Sleep(iLongDelay)
+        Threading.Thread.Sleep(iPenaltyDelay)
         ' A level score names the away side.
         sMsg = IIf(iHomeScore > iAwayScore, Trim(sHomeTeam), Trim(sAwayTeam)) & " win the penalty shoot-out!!!"
         DisplayLine(sMsg)
-        Threading.Thread.Sleep(iLongDelay)
+        Threading.Thread.Sleep(iPenaltyDelay)
     End Sub
 
     ''' <summary>
@@ -1265,7 +1264,6 @@ Public Class fMain
 
     Private Sub picSettings_Click(sender As Object, e As EventArgs) Handles picSettings.Click
         Dim iCnt As Integer
-        Dim g As Version
 
         'Don't let them do this while a game is playing.
         If lWatchingMatch Then
@@ -1309,8 +1307,7 @@ Public Class fMain
             End If
 
             'update version number
-            g = My.Application.Info.Version
-            .labVersionNo.Text = g.ToString
+            .labVersionNo.Text = My.Application.Info.Version.ToString
 
             'Update path
             .labPath.Text = My.Application.Info.DirectoryPath

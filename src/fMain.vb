@@ -77,7 +77,7 @@ Public Class fMain
     ''' runs on the UI thread and stays responsive only through DoEvents.
     ''' </summary>
     Private Function lWatchThisMatch(iWatchThisMatch As Integer) As Boolean
-        Dim iFromLine, iToLine, i, iColon, iPos, iEnd As Integer
+        Dim iFromLine, iToLine, i, iColon, iPos, iScorerIndex As Integer
         Dim sLine As String
         Dim iDelay As Integer
         Dim iAttackLines As Integer
@@ -91,18 +91,18 @@ Public Class fMain
         Dim sPlayer As String
         Dim lHomeTeamMove As Boolean
         Dim iHomeShots As Integer
-        Dim iHomeSaves As Integer
+        Dim iHomeShotsOnTarget As Integer
         Dim iAwayShots As Integer
-        Dim iAwaySaves As Integer
+        Dim iAwayShotsOnTarget As Integer
         Dim dStartTime As DateTime
         Dim tsElapsed As TimeSpan
         Dim lPenaltiesNeeded As Boolean
-        Dim lFound As Boolean
+        Dim lNewScorer As Boolean
         Dim lBooking As Boolean
         Dim lOffence As Boolean
         Dim iHomePossession As Integer
         Dim iAwayPossession As Integer
-        Dim iPenaltyRecord As Integer
+        Dim iFlagLastGoal As Integer
 
         lWatchingMatch = True
         FuncTogglePlayControls(picPause, picPlay, picSkip, picStop, picFaster, picSlower, "Playing")
@@ -139,13 +139,13 @@ Public Class fMain
         sAwayTeam = Trim$(matches(iWatchThisMatch).sAwayTeam)
         iHomeGoals = 0
         iHomeShots = 0
-        iHomeSaves = 0
+        iHomeShotsOnTarget = 0
         iHomePossession = 0
         iAwayGoals = 0
         iAwayShots = 0
-        iAwaySaves = 0
+        iAwayShotsOnTarget = 0
         iAwayPossession = 0
-        iPenaltyRecord = -1
+        iFlagLastGoal = -1
         sPlayer = ""
         ' The score label restarts at 0 : 0 for each match.
         labScore.Text = sHomeTeam & " " & Format(iHomeGoals, "#0") & " : " & Format(iAwayGoals, "#0") & " " & sAwayTeam
@@ -163,8 +163,7 @@ Public Class fMain
                 ' "(OG)". This runs on the raw line, before runs of spaces are collapsed below,
                 ' because it depends on fixed columns.
                 If iAttackLines = 2 Then
-                    iColon = InStr(sLine, "There's a deflection off", CompareMethod.Text)
-                    If iColon > 0 Then
+                    If InStr(sLine, "There's a deflection off", CompareMethod.Text) > 0 Then
                         sPlayer = Trim$(Mid$(sLine, 35)) & "(OG)"
                     Else
                         sPlayer = Trim$(Microsoft.VisualBasic.Left(sLine, 24))
@@ -372,7 +371,7 @@ Public Class fMain
                         ' minute is removed.
                         If lHomeTeamMove Then
                             iHomeGoals -= 1
-                            iEnd = 0
+                            iScorerIndex = 0
                             For Each oScorer In aScorers
                                 If oScorer.sTeam = sHomeTeam And oScorer.sPlayer = sPlayer Then
                                     iPos = InStrRev(oScorer.sMins, ",", -1, CompareMethod.Text)
@@ -381,26 +380,26 @@ Public Class fMain
                                     Else
                                         ' RemoveAt is followed straight by Exit For, so the
                                         ' enumeration does not continue over the changed list.
-                                        aScorers.RemoveAt(iEnd)
+                                        aScorers.RemoveAt(iScorerIndex)
                                     End If
                                     Exit For
                                 End If
-                                iEnd += 1
+                                iScorerIndex += 1
                             Next
                         Else
                             iAwayGoals -= 1
-                            iEnd = 0
+                            iScorerIndex = 0
                             For Each oScorer In aScorers
                                 If oScorer.sTeam = sAwayTeam And oScorer.sPlayer = sPlayer Then
                                     iPos = InStrRev(oScorer.sMins, ",", -1, CompareMethod.Text)
                                     If iPos > 0 Then
                                         oScorer.sMins = Microsoft.VisualBasic.Left(oScorer.sMins, iPos - 1)
                                     Else
-                                        aScorers.RemoveAt(iEnd)
+                                        aScorers.RemoveAt(iScorerIndex)
                                     End If
                                     Exit For
                                 End If
-                                iEnd += 1
+                                iScorerIndex += 1
                             Next
                         End If
                         labScore.Text = sHomeTeam & " " & Format(iHomeGoals, "#0") & " : " & Format(iAwayGoals, "#0") & " " & sAwayTeam
@@ -415,46 +414,45 @@ Public Class fMain
                                 labAwayScorers.Text = labAwayScorers.Text & oScorer.sPlayer & " " & oScorer.sMins
                             End If
                         Next
-                        iPenaltyRecord = -1
+                        iFlagLastGoal = -1
                     End If
 
                     If InStr(sLine, "It was SAVED by the goalkeeper.", CompareMethod.Text) > 0 Then
                         If lHomeTeamMove Then
-                            iHomeSaves += 1
+                            iHomeShotsOnTarget += 1
                         Else
-                            iAwaySaves += 1
+                            iAwayShotsOnTarget += 1
                         End If
-                        iPenaltyRecord = -1
+                        iFlagLastGoal = -1
                     End If
                     If InStr(sLine, "** He scores **", CompareMethod.Text) > 0 Or InStr(sLine, "Oh, no! An own goal!", CompareMethod.Text) > 0 Then
                         If lHomeTeamMove Then
                             iHomeGoals += 1
-                            ' The saves counter also rises on a goal, so it holds saved plus
-                            ' scored shots for the attacking side.
-                            iHomeSaves += 1
-                            lFound = True
+                            ' A goal is a shot on target too.
+                            iHomeShotsOnTarget += 1
+                            lNewScorer = True
                             For Each oScorer In aScorers
                                 If oScorer.sTeam = sHomeTeam And oScorer.sPlayer = sPlayer Then
                                     oScorer.sMins = oScorer.sMins & ", (" & Format(iMinute, "#0") & ")"
-                                    lFound = False
+                                    lNewScorer = False
                                     Exit For
                                 End If
                             Next
-                            ' lFound is True when no entry exists yet for this player and side. A
+                            ' lNewScorer is True when no entry exists yet for this player and side. A
                             ' repeat scorer gets the minute appended, for example "(12), (40)".
-                            If lFound Then aScorers.Add(New Goal("(" & Format(iMinute, "#0") & ")", sHomeTeam, sPlayer))
+                            If lNewScorer Then aScorers.Add(New Goal("(" & Format(iMinute, "#0") & ")", sHomeTeam, sPlayer))
                         Else
                             iAwayGoals += 1
-                            iAwaySaves += 1
-                            lFound = True
+                            iAwayShotsOnTarget += 1
+                            lNewScorer = True
                             For Each oScorer In aScorers
                                 If oScorer.sTeam = sAwayTeam And oScorer.sPlayer = sPlayer Then
                                     oScorer.sMins = oScorer.sMins & ", (" & Format(iMinute, "#0") & ")"
-                                    lFound = False
+                                    lNewScorer = False
                                     Exit For
                                 End If
                             Next
-                            If lFound Then aScorers.Add(New Goal("(" & Format(iMinute, "#0") & ")", sAwayTeam, sPlayer))
+                            If lNewScorer Then aScorers.Add(New Goal("(" & Format(iMinute, "#0") & ")", sAwayTeam, sPlayer))
                         End If
                         labScore.Text = sHomeTeam & " " & Format(iHomeGoals, "#0") & " : " & Format(iAwayGoals, "#0") & " " & sAwayTeam
                         labHomeScorers.Text = ""
@@ -468,18 +466,18 @@ Public Class fMain
                                 labAwayScorers.Text = labAwayScorers.Text & oScorer.sPlayer & " " & oScorer.sMins
                             End If
                         Next
-                        iPenaltyRecord = -1
+                        iFlagLastGoal = -1
                     End If
                     ' A miss or the final whistle forces a stats refresh.
                     If InStr(sLine, "The ball goes WIDE of the goal", CompareMethod.Text) > 0 Or InStr(sLine, "Ohhh, just inches WIDE!", CompareMethod.Text) > 0 Or InStr(sLine, "final whistle...", CompareMethod.Text) > 0 Then
-                        iPenaltyRecord = -1
+                        iFlagLastGoal = -1
                     End If
-                    ' iPenaltyRecord is -1 whenever a stat changed since the last refresh. It
+                    ' iFlagLastGoal is -1 whenever a stat changed since the last refresh. It
                     ' starts at -1 so the first shown line draws the stats box, and it is set back
                     ' to 0 once redrawn.
-                    If iPenaltyRecord <> 0 Then
-                        FuncStats(labStat1, labStat2, iHomeGoals, iAwayGoals, iHomeShots, iAwayShots, iHomeSaves, iAwaySaves, iHomePossession, iAwayPossession)
-                        iPenaltyRecord = 0
+                    If iFlagLastGoal <> 0 Then
+                        FuncStats(labStat1, labStat2, iHomeGoals, iAwayGoals, iHomeShots, iAwayShots, iHomeShotsOnTarget, iAwayShotsOnTarget, iHomePossession, iAwayPossession)
+                        iFlagLastGoal = 0
                     End If
                     ' This is a busy wait rather than Thread.Sleep so that DoEvents keeps the
                     ' pause, skip and stop buttons live. The wait ends early as soon as one of
@@ -554,7 +552,6 @@ Public Class fMain
         Dim sResult As String
         Dim iHomeGoals As Integer = 0
         Dim iAwayGoals As Integer = 0
-        Dim iLoop As Integer
         Dim iColon As Integer
         Dim iCount As Integer
         sKickingPlayer = ""
@@ -1053,20 +1050,19 @@ Public Class fMain
                 End Try
             End If
 
-            Dim version As System.Version = My.Application.Info.Version
-            .labVersionNo.Text = version.ToString
+            .labVersionNo.Text = My.Application.Info.Version.ToString
             .labPath.Text = My.Application.Info.DirectoryPath
             .LabScoreboard.BackColor = My.Settings.ScoreboardColour
             .LabScoreboard.ForeColor = My.Settings.ScoreboardFontColour
-            .labClock.Parent = CType(.picDemo, Control)
+            .labClock.Parent = .picDemo
             .labClock.Top = 31
             .labClock.Left = 421
             .labClock.ForeColor = My.Settings.ClockFontColour
-            .labUnhighlighted.Parent = CType(.picDemo, Control)
+            .labUnhighlighted.Parent = .picDemo
             .labUnhighlighted.Top = 133
             .labUnhighlighted.Left = 105
             .labUnhighlighted.ForeColor = My.Settings.UnHighlightedFontColour
-            .labHighlighted.Parent = CType(.picDemo, Control)
+            .labHighlighted.Parent = .picDemo
             .labHighlighted.Top = 172
             .labHighlighted.Left = 105
             .labHighlighted.ForeColor = My.Settings.HighlightedFontColour
@@ -1127,7 +1123,7 @@ Public Class fMain
 
         ' sLeagueKey, iSessionNo and iSeasonNo are shared. They are saved here and restored after
         ' the dialog so that browsing another league does not replace the loaded one.
-        Dim sOldSLeagueKey As String = sLeagueKey
+        Dim sOldLeagueKey As String = sLeagueKey
         Dim iOldSessionNo As Integer = iSessionNo
         Dim iOldSeasonNo As Integer = iSeasonNo
 
@@ -1141,7 +1137,7 @@ Public Class fMain
             oStats = Nothing
         End If
 
-        sLeagueKey = sOldSLeagueKey
+        sLeagueKey = sOldLeagueKey
         iSessionNo = iOldSessionNo
         iSeasonNo = iOldSeasonNo
     End Sub
@@ -1179,7 +1175,7 @@ Public Class fMain
 
         ' As in picStats_Click, the shared league, session and season values are restored after
         ' the dialog.
-        Dim sOldSLeagueKey As String = sLeagueKey
+        Dim sOldLeagueKey As String = sLeagueKey
         Dim iOldSessionNo As Integer = iSessionNo
         Dim iOldSeasonNo As Integer = iSeasonNo
 
@@ -1194,7 +1190,7 @@ Public Class fMain
             oSuperSnooper = Nothing
         End If
 
-        sLeagueKey = sOldSLeagueKey
+        sLeagueKey = sOldLeagueKey
         iSessionNo = iOldSessionNo
         iSeasonNo = iOldSeasonNo
     End Sub
