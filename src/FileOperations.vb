@@ -94,7 +94,7 @@ Module FileOperations
         Dim sFile As String
         Dim fShowResults As fLoad
         Dim oNewsroom As Image = Nothing
-        Dim iTextBoxes As Integer
+        Dim iOtherFiles As Integer
         Dim sBestGame As String
         Dim sMessage As String
 
@@ -133,7 +133,7 @@ Module FileOperations
             ' every file whose name lacks "INDEX". The start of -1 also takes off the display
             ' file. For example, Display, Ascii, table.cmp, the .db and one extra file give -1 - 3
             ' + 5 = 1 other file.
-            iTextBoxes = -1
+            iOtherFiles = -1
 
             ' The results report is found as SuperSnooper finds it, by its upper-cased name.
             sFile = Dir(sPath & "\*.txt", FileAttribute.Normal)
@@ -141,35 +141,35 @@ Module FileOperations
                 sFile = Dir()
             Loop
             If Len(sFile) > 0 Then
-                iTextBoxes = iTextBoxes - 1
+                iOtherFiles = iOtherFiles - 1
             Else
                 .picResult.BackgroundImage = My.Resources.cross_icon
             End If
 
             sFile = Dir(sPath & "\table.cmp", FileAttribute.Normal)
             If Len(sFile) > 0 Then
-                iTextBoxes = iTextBoxes - 1
+                iOtherFiles = iOtherFiles - 1
             Else
                 .picTable.BackgroundImage = My.Resources.cross_icon
             End If
 
             sFile = Dir(sPath & "\trans*.txt", FileAttribute.Normal)
             If Len(sFile) > 0 Then
-                iTextBoxes = iTextBoxes - 1
+                iOtherFiles = iOtherFiles - 1
             Else
                 .picTransfer.BackgroundImage = My.Resources.cross_icon
             End If
 
             sFile = Dir(sPath & "\aucres*.txt", FileAttribute.Normal)
             If Len(sFile) > 0 Then
-                iTextBoxes = iTextBoxes - 1
+                iOtherFiles = iOtherFiles - 1
             Else
                 .picAuction.BackgroundImage = My.Resources.cross_icon
             End If
 
             sFile = Dir(sPath & "\" & sProgTitle & ".db", FileAttribute.Normal)
             If Len(sFile) > 0 Then
-                iTextBoxes = iTextBoxes - 1
+                iOtherFiles = iOtherFiles - 1
             Else
                 .picStatsDB.BackgroundImage = My.Resources.cross_icon
             End If
@@ -180,14 +180,14 @@ Module FileOperations
 
             Do Until Len(sFile) = 0
                 If Not sFile.Contains("INDEX") Then
-                    iTextBoxes = iTextBoxes + 1
+                    iOtherFiles = iOtherFiles + 1
                 End If
 
                 sFile = Dir()
             Loop
 
-            If iTextBoxes > 0 Then
-                .labOther.Text = Trim(Str(iTextBoxes)) & " other files"
+            If iOtherFiles > 0 Then
+                .labOther.Text = Trim(Str(iOtherFiles)) & " other files"
             Else
                 .picOther.BackgroundImage = My.Resources.cross_icon
                 .labOther.Text = "0 other files"
@@ -344,17 +344,14 @@ Module FileOperations
         ' File.OpenText is outside the Try, so an open failure goes to the caller instead of
         ' returning False. The Close below runs on both the success and the caught-error paths.
         Dim r As StreamReader = File.OpenText(sFile)
-        Dim sMessage As String
         Dim iRecordNo As Integer
-        Dim iSpacePos As Integer
+        Dim iPos As Integer
         Dim sHomeTeam As String
         Dim sAwayTeam As String
-        Dim ihPos As Integer
-        Dim iaPos As Integer
-        Dim iCheckLinesPos As Integer
+        Dim iStartLine As Integer
         Dim lHomeTeam As Boolean,
-            lCautionedHome As Boolean,
-            lDismissedHome As Boolean
+            lBooking As Boolean,
+            lOffence As Boolean
 
         ' reset all counters
         matches.Clear()
@@ -375,15 +372,15 @@ Module FileOperations
         iAwayWin = 0
         iDraw = 0
 
-        Dim iScoreBoost As Integer
+        Dim iExcitement As Integer
         Dim iFinalHome As Integer
         Dim iFinalAway As Integer
         Dim iHomeAttack As Integer,
             iAwayAttack As Integer
-        Dim iHomeGoal As Integer,
-            iAwayGoal As Integer,
-            iHomeSave As Integer,
-            iAwaySave As Integer
+        Dim iHomeShotsOnTarget As Integer,
+            iAwayShotsOnTarget As Integer,
+            iHomeOwnGoalScored As Integer,
+            iAwayOwnGoalScored As Integer
         Dim iHomePenalty As Integer,
             iAwayPenalty As Integer
         Dim iHomeCaution As Integer,
@@ -393,7 +390,7 @@ Module FileOperations
         Dim iHomeInjury As Integer,
             iAwayInjury As Integer
 
-        iScoreBoost = 0
+        iExcitement = 0
 
         ' aDisplay(0) is never filled. Display lines are stored from index 1, so each index
         ' matches its line number in the file.
@@ -409,11 +406,11 @@ Module FileOperations
 
                 If line.Contains(" -V- ") Then
                     iMatch = iMatch + 1
-                    iSpacePos = InStr(line, " -V- ")
+                    iPos = InStr(line, " -V- ")
                     ' Mid(..., 10) drops the first nine characters before the home name. The away
                     ' name starts after the five-character " -V- ".
-                    sHomeTeam = Trim(Mid(Left(line, iSpacePos - 1), 10))
-                    sAwayTeam = Trim(Mid(line, iSpacePos + 5))
+                    sHomeTeam = Trim(Mid(Left(line, iPos - 1), 10))
+                    sAwayTeam = Trim(Mid(line, iPos + 5))
 
                 ElseIf line.Contains(" attack") Then
                     If line.Contains(" attack's") Then
@@ -427,24 +424,24 @@ Module FileOperations
                     End If
 
                 ElseIf line.Contains("** He scores **") Then
-                    ' iScoreBoost sums weighted events for each match: score 7, own goal 9,
+                    ' iExcitement sums weighted events for each match: score 7, own goal 9,
                     ' sending off 6, injury 5, booking 3, penalty 2, disallowed goal 2. For
                     ' example, two scores and a booking give 17. It resets at each START.
-                    iScoreBoost = iScoreBoost + 7
+                    iExcitement = iExcitement + 7
                     If lHomeTeam = True Then
-                        iHomeGoal = iHomeGoal + 1
+                        iHomeShotsOnTarget = iHomeShotsOnTarget + 1
                     Else
-                        iAwayGoal = iAwayGoal + 1
+                        iAwayShotsOnTarget = iAwayShotsOnTarget + 1
                     End If
 
                 ElseIf line.Contains("Oh, no! An own goal!") Then
-                    iScoreBoost = iScoreBoost + 9
+                    iExcitement = iExcitement + 9
                     iOwnGoals = iOwnGoals + 1
                     If lHomeTeam Then
-                        iHomeSave = iHomeSave + 1
+                        iHomeOwnGoalScored = iHomeOwnGoalScored + 1
                         iHomeAttack = iHomeAttack - 1
                     Else
-                        iAwaySave = iAwaySave + 1
+                        iAwayOwnGoalScored = iAwayOwnGoalScored + 1
                         iAwayAttack = iAwayAttack - 1
                     End If
 
@@ -456,10 +453,10 @@ Module FileOperations
                 ElseIf line.Contains("  No, the referee has disallowed it") Then
                     iDisallowed = iDisallowed + 1
                     iGoals = iGoals - 1
-                    iScoreBoost = iScoreBoost + 2
+                    iExcitement = iExcitement + 2
 
                 ElseIf line.Contains(" ** It's a PENALTY for ") Then
-                    iScoreBoost = iScoreBoost + 2
+                    iExcitement = iExcitement + 2
                     If lHomeTeam = True Then
                         iHomePenalty = iHomePenalty + 1
                     Else
@@ -468,43 +465,43 @@ Module FileOperations
 
                 ElseIf line.Contains("It was SAVED by the goalkeeper.") Then
                     If lHomeTeam = True Then
-                        iHomeGoal = iHomeGoal + 1
+                        iHomeShotsOnTarget = iHomeShotsOnTarget + 1
                     Else
-                        iAwayGoal = iAwayGoal + 1
+                        iAwayShotsOnTarget = iAwayShotsOnTarget + 1
                     End If
 
                 ElseIf line.Contains("  A player has been BOOKED") Then
-                    iScoreBoost = iScoreBoost + 3
+                    iExcitement = iExcitement + 3
                     iyellow = iyellow + 1
                     ' A booking or sending off only sets a flag. The next "** It's " line names
                     ' the team, and that decides home or away and clears the flag. A pending
                     ' booking is resolved before a pending sending off.
-                    lCautionedHome = True
+                    lBooking = True
 
                 ElseIf line.Contains("  A player has been SENT OFF!") Then
-                    iScoreBoost = iScoreBoost + 6
+                    iExcitement = iExcitement + 6
                     ired = ired + 1
-                    lDismissedHome = True
+                    lOffence = True
 
                 ElseIf line.Contains("** It's ") Then
-                    If lCautionedHome Then
+                    If lBooking Then
                         If line.Contains(sHomeTeam) Then
                             iHomeCaution = iHomeCaution + 1
                         Else
                             iAwayCaution = iAwayCaution + 1
                         End If
-                        lCautionedHome = False
-                    ElseIf lDismissedHome Then
+                        lBooking = False
+                    ElseIf lOffence Then
                         If line.Contains(sHomeTeam) Then
                             iHomeDismissal = iHomeDismissal + 1
                         Else
                             iAwayDismissal = iAwayDismissal + 1
                         End If
-                        lDismissedHome = False
+                        lOffence = False
                     End If
 
                 ElseIf line.Contains(" has been INJURED for ") Then
-                    iScoreBoost = iScoreBoost + 5
+                    iExcitement = iExcitement + 5
                     iInjuries = iInjuries + 1
                     ' "99 games" counts as a season-long injury. iAllSeason drives the "career
                     ' threatening" text in the summary.
@@ -529,10 +526,10 @@ Module FileOperations
                     ' 1" the colon is at 5, so Mid(2,2) gives " 3" and Mid(6,2) gives " 1". A
                     ' non-numeric field throws in the implicit conversion, and the outer Try then
                     ' fails the whole parse.
-                    iSpacePos = InStr(line, ":")
-                    If iSpacePos > 3 Then
-                        iFinalHome = Mid(line, iSpacePos - 3, 2)
-                        iFinalAway = Mid(line, iSpacePos + 1, 2)
+                    iPos = InStr(line, ":")
+                    If iPos > 3 Then
+                        iFinalHome = Mid(line, iPos - 3, 2)
+                        iFinalAway = Mid(line, iPos + 1, 2)
 
                         If iFinalHome > iFinalAway Then
                             ihomeWin = ihomeWin + 1
@@ -545,14 +542,14 @@ Module FileOperations
 
                 ElseIf line = "START" Then
                     If Len(sHomeTeam) > 0 And Len(sAwayTeam) > 0 Then
-                        matches.Add(New Match(iMatch, sHomeTeam, sAwayTeam, iCheckLinesPos, iScoreBoost))
+                        matches.Add(New Match(iMatch, sHomeTeam, sAwayTeam, iStartLine, iExcitement))
                         Call db.dbAddStats(sHomeTeam, sAwayTeam, iFinalHome, iFinalAway,
                             iHomeAttack,
                             iAwayAttack,
-                            iHomeGoal,
-                            iAwayGoal,
-                            iHomeSave,
-                            iAwaySave,
+                            iHomeShotsOnTarget,
+                            iAwayShotsOnTarget,
+                            iHomeOwnGoalScored,
+                            iAwayOwnGoalScored,
                             iHomeCaution,
                             iAwayCaution,
                             iHomeDismissal,
@@ -563,15 +560,15 @@ Module FileOperations
                             iAwayPenalty)
                     End If
 
-                    ' iCheckLinesPos becomes the aDisplay index of this START line. It is stored
+                    ' iStartLine becomes the aDisplay index of this START line. It is stored
                     ' with the match that follows.
-                    iCheckLinesPos = iRecordNo
+                    iStartLine = iRecordNo
                     iHomeAttack = 0
                     iAwayAttack = 0
-                    iHomeGoal = 0
-                    iAwayGoal = 0
-                    iHomeSave = 0
-                    iAwaySave = 0
+                    iHomeShotsOnTarget = 0
+                    iAwayShotsOnTarget = 0
+                    iHomeOwnGoalScored = 0
+                    iAwayOwnGoalScored = 0
                     iHomePenalty = 0
                     iAwayPenalty = 0
                     iHomeCaution = 0
@@ -581,19 +578,19 @@ Module FileOperations
                     iHomeInjury = 0
                     iAwayInjury = 0
 
-                    iScoreBoost = 0
+                    iExcitement = 0
                 End If
 
             Loop
 
-            matches.Add(New Match(iMatch, sHomeTeam, sAwayTeam, iCheckLinesPos, iScoreBoost))
+            matches.Add(New Match(iMatch, sHomeTeam, sAwayTeam, iStartLine, iExcitement))
             Call db.dbAddStats(sHomeTeam, sAwayTeam, iFinalHome, iFinalAway,
                             iHomeAttack,
                             iAwayAttack,
-                            iHomeGoal,
-                            iAwayGoal,
-                            iHomeSave,
-                            iAwaySave,
+                            iHomeShotsOnTarget,
+                            iAwayShotsOnTarget,
+                            iHomeOwnGoalScored,
+                            iAwayOwnGoalScored,
                             iHomeCaution,
                             iAwayCaution,
                             iHomeDismissal,
@@ -775,9 +772,9 @@ Module FileOperations
         Dim r As StreamReader = File.OpenText(sFile)
         Dim sText As String
         Dim sMessage As String
-        Dim iPostCount As Integer
+        Dim iDivision As Integer
         Dim iPos As Integer
-        Dim iNextChar As Integer
+        Dim iField As Integer
         Dim iPrevPoints As Integer
         Dim cSpace As Char
 
@@ -786,11 +783,11 @@ Module FileOperations
         Try
 
             ' The first two lines of the table file are headers and are skipped.
-            For iNextChar = 1 To 2
+            For iField = 1 To 2
                 If Not r.Peek() = -1 Then sText = r.ReadLine()
             Next
 
-            iPostCount = 0
+            iDivision = 0
             iPos = 1
             iPrevPoints = 0
 
@@ -804,33 +801,33 @@ Module FileOperations
                 ' Each team has 15 more lines, one field per line. Fields 1 and 2 are dropped, and
                 ' the rest are right-aligned to fixed widths so the columns line up under the
                 ' header.
-                For iNextChar = 1 To 15
+                For iField = 1 To 15
                     If Not r.Peek() = -1 Then
                         sText = r.ReadLine()
-                        If iNextChar = 1 Or iNextChar = 2 Then
+                        If iField = 1 Or iField = 2 Then
                             sText = ""
-                        ElseIf iNextChar >= 3 And iNextChar <= 8 Or iNextChar = 10 Or iNextChar >= 11 And iNextChar <= 13 Then
+                        ElseIf iField >= 3 And iField <= 8 Or iField = 10 Or iField >= 11 And iField <= 13 Then
                             If Len(sText) < 3 Then sText = sText.PadLeft(3, cSpace)
-                        ElseIf iNextChar = 9 Then
+                        ElseIf iField = 9 Then
                             If Len(sText) < 5 Then sText = sText.PadLeft(5, cSpace)
-                        ElseIf iNextChar = 14 Then
+                        ElseIf iField = 14 Then
                             If Len(sText) < 6 Then sText = sText.PadLeft(5, cSpace)
                             ' Points fall within a division. A rise over the previous row starts
                             ' the next division and restarts positions at 1. For example, 30, 25,
                             ' 12 then 28 opens DIVISION 2 at 28. iPrevPoints starts at 0, so a
                             ' first row with points opens division 1.
                             If Val(sText) > iPrevPoints Then
-                                iPostCount = iPostCount + 1
+                                iDivision = iDivision + 1
                                 iPos = 1
-                                If iPostCount <> 1 Then oTextBox.Text = oTextBox.Text & vbNewLine
+                                If iDivision <> 1 Then oTextBox.Text = oTextBox.Text & vbNewLine
                                 oTextBox.Text = oTextBox.Text &
-                                    "   DIVISION " & Format(iPostCount, "0") &
+                                    "   DIVISION " & Format(iDivision, "0") &
                                     "      PL WN DR LS GF GA   WN DR LS GF GA  PTS  DIF" & vbNewLine
                                 oTextBox.Text = oTextBox.Text &
                                     "-- --------------- -- -- -- -- -- --   -- -- -- -- --  ---  ---" & vbNewLine
                             End If
                             iPrevPoints = Val(sText)
-                        ElseIf iNextChar = 15 Then
+                        ElseIf iField = 15 Then
                             If Len(sText) < 6 Then sText = sText.PadLeft(5, cSpace)
                         End If
                         sMessage = sMessage & sText

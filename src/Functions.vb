@@ -113,7 +113,7 @@ Module Functions
         Dim aBrushC As Brush
         Dim colDash As Pen
         Dim rRectangle As Rectangle
-        Dim nTotal As Single
+        Dim nHomeShare As Single
 
         ' Initialise if necessary
         If iHomePosession = 0 And iAwayPosession = 0 Then iHomePosession = 1 : iAwayPosession = 1
@@ -121,13 +121,13 @@ Module Functions
         ' Home share of the bar. Both zero is treated as 1:1, so nothing divides by zero and the
         ' bar splits 50/50. For example, 30 home and 10 away gives 0.75, so red covers three
         ' quarters of the width.
-        nTotal = iHomePosession / (iHomePosession + iAwayPosession)
+        nHomeShare = iHomePosession / (iHomePosession + iAwayPosession)
 
         colDash = New Pen(Color.Red, 1)
         aBrushC = New SolidBrush(Color.Red)
         ' The red home section starts at the left edge, 70 px above the bottom of the form. Its
         ' height reaches past the form and is clipped.
-        rRectangle = New Rectangle(0, frm.Height - 70, frm.Width * nTotal, frm.Height)
+        rRectangle = New Rectangle(0, frm.Height - 70, frm.Width * nHomeShare, frm.Height)
         graphicsObj.DrawRectangle(colDash, rRectangle)
         graphicsObj.FillRectangle(aBrushC, rRectangle)
         colDash.Dispose() : aBrushC.Dispose()
@@ -136,14 +136,14 @@ Module Functions
         aBrushC = New SolidBrush(Color.Blue)
         ' Blue starts where red ends and runs past the right edge, where it is clipped. Blue is
         ' drawn second, so it owns the boundary pixel.
-        rRectangle = New Rectangle(frm.Width * nTotal, frm.Height - 70, frm.Width, frm.Height)
+        rRectangle = New Rectangle(frm.Width * nHomeShare, frm.Height - 70, frm.Width, frm.Height)
         graphicsObj.DrawRectangle(colDash, rRectangle)
         graphicsObj.FillRectangle(aBrushC, rRectangle)
         colDash.Dispose() : aBrushC.Dispose() : graphicsObj.Dispose()
 
     End Sub
 
-    Public Sub FuncStats(ByRef txtStat1 As Control, ByRef txtStat2 As Control, ByVal iHomescore As Integer, ByVal iAwayScore As Integer, _
+    Public Sub FuncStats(ByRef labStat1 As Control, ByRef labStat2 As Control, ByVal iHomescore As Integer, ByVal iAwayScore As Integer, _
         ByVal iHomeShots As Integer, ByVal iAwayShots As Integer, ByVal iHomeShotsOnTarget As Integer, ByVal iAwayShotsOnTarget As Integer, _
         ByVal iHomePossession As Integer, ByVal iAwayPossession As Integer)
 
@@ -154,77 +154,77 @@ Module Functions
         '*** Statistics panel set up in two sections so that one label could use bold font while the other was normal.
         ' Both panels use same border line style so, as of v.1.2.2, they are shown as a single unit.
         sPadChar = System.Convert.ToChar(" ")
-        ' txtStat1 holds raw counts in four rows: shots, on target, off target and goals. "#0"
+        ' labStat1 holds raw counts in four rows: shots, on target, off target and goals. "#0"
         ' shows 0 rather than blank. PadLeft(5) right-aligns up to two digits: "3 | " becomes " 3
         ' | ". Three digits push that row out of line.
         sText = Format(iHomeShots, "#0") & " | "
         sText = sText.PadLeft(5, sPadChar)
-        txtStat1.Text = sText
+        labStat1.Text = sText
 
         sText = Format(iAwayShots, "#0")
         sText = sText.PadRight(2, sPadChar)
-        txtStat1.Text = txtStat1.Text & sText & vbCrLf
+        labStat1.Text = labStat1.Text & sText & vbCrLf
 
         sText = Format(iHomeShotsOnTarget, "#0") & " | "
         sText = sText.PadLeft(5, sPadChar)
-        txtStat1.Text = txtStat1.Text & sText
+        labStat1.Text = labStat1.Text & sText
 
         sText = Format(iAwayShotsOnTarget, "#0")
         sText = sText.PadRight(2, sPadChar)
-        txtStat1.Text = txtStat1.Text & sText & vbCrLf
+        labStat1.Text = labStat1.Text & sText & vbCrLf
 
         iMisses = iHomeShots - iHomeShotsOnTarget
         sText = Format(iMisses, "#0") & " | "
         sText = sText.PadLeft(5, sPadChar)
-        txtStat1.Text = txtStat1.Text & sText
+        labStat1.Text = labStat1.Text & sText
 
         iMisses = iAwayShots - iAwayShotsOnTarget
         sText = Format(iMisses, "#0")
         sText = sText.PadRight(2, sPadChar)
-        txtStat1.Text = txtStat1.Text & sText & vbCrLf
+        labStat1.Text = labStat1.Text & sText & vbCrLf
 
         sText = Format(iHomescore, "#0") & " | "
         sText = sText.PadLeft(5, sPadChar)
-        txtStat1.Text = txtStat1.Text & sText
+        labStat1.Text = labStat1.Text & sText
 
         sText = Format(iAwayScore, "#0")
         sText = sText.PadRight(2, sPadChar)
-        txtStat1.Text = txtStat1.Text & sText
+        labStat1.Text = labStat1.Text & sText
 
 
-        ' txtStat2 starts with a blank line so its first percentage lines up with the on-target
-        ' row of txtStat1. The shots row has no percentage. IIf evaluates both branches, so the
+        ' labStat2 starts with a blank line so its first percentage lines up with the on-target
+        ' row of labStat1. The shots row has no percentage. IIf evaluates both branches, so the
         ' division still runs when shots are 0. It does not throw, because / gives a Double.
         ' Integer division (\) would throw here.
         sText = IIf(iHomeShots = 0, "0% | ", Format((iHomeShotsOnTarget / iHomeShots) * 100, "##0") & "% | ")
         ' "##0" rounds to whole percent. For example, 2 on target from 3 shots is 66.67, shown as
         ' "67% | ".
         sText = sText.PadLeft(7, sPadChar)
-        txtStat2.Text = vbCrLf & sText
+        labStat2.Text = vbCrLf & sText
 
         sText = IIf(iAwayShots = 0, "0%", Format((iAwayShotsOnTarget / iAwayShots) * 100, "##0") & "%")
         sText = sText.PadRight(4, sPadChar)
-        txtStat2.Text = txtStat2.Text & sText
+        labStat2.Text = labStat2.Text & sText
 
         iMisses = iHomeShots - iHomeShotsOnTarget
         sText = IIf(iHomeShots = 0, "0% | ", Format((iMisses / iHomeShots) * 100, "##0") & "% | ")
         sText = sText.PadLeft(7, sPadChar)
-        txtStat2.Text = txtStat2.Text & vbCrLf & sText
+        labStat2.Text = labStat2.Text & vbCrLf & sText
 
         iMisses = iAwayShots - iAwayShotsOnTarget
         sText = IIf(iAwayShots = 0, "0%", Format((iMisses / iAwayShots) * 100, "##0") & "%")
         sText = sText.PadRight(4, sPadChar)
-        txtStat2.Text = txtStat2.Text & sText
+        labStat2.Text = labStat2.Text & sText
 
 
         ' Conversion rate: goals as a share of all shots, not of shots on target.
         sText = IIf(iHomeShots = 0, "0% | ", Format((iHomescore / iHomeShots) * 100, "##0") & "% | ")
         sText = sText.PadLeft(7, sPadChar)
-        txtStat2.Text = txtStat2.Text & vbCrLf & sText
+        labStat2.Text = labStat2.Text & vbCrLf & sText
 
         sText = IIf(iAwayShots = 0, "0%", Format((iAwayScore / iAwayShots) * 100, "##0") & "%")
         sText = sText.PadRight(4, sPadChar)
-        txtStat2.Text = txtStat2.Text & sText & vbCrLf
+        labStat2.Text = labStat2.Text & sText & vbCrLf
 
         '*** Away team with on-target but missed
         Dim iMisses2 As Integer
@@ -237,7 +237,7 @@ Module Functions
             sText = sText.PadLeft(7, sPadChar)
         End If
 
-        txtStat2.Text = txtStat2.Text & vbCrLf & sText
+        labStat2.Text = labStat2.Text & vbCrLf & sText
         '*** Home team with on-target but missed
         If iHomescore = 0 And iHomeShotsOnTarget > 0 Then
             sText = "100%"
@@ -247,17 +247,17 @@ Module Functions
             sText = sText.PadRight(4, sPadChar)
         End If
 
-        txtStat2.Text = txtStat2.Text & sText & vbCrLf
+        labStat2.Text = labStat2.Text & sText & vbCrLf
 
         ' The division only runs when home possession is above zero, so the sum is never zero
         ' here. For example, 60 and 40 give "60% | " and "40%".
         sText = IIf(iHomePossession = 0, "0% | ", Format((iHomePossession / (iHomePossession + iAwayPossession)) * 100, "##0") & "% | ")
         sText = sText.PadLeft(7, sPadChar)
-        txtStat2.Text = txtStat2.Text & vbCrLf & sText
+        labStat2.Text = labStat2.Text & vbCrLf & sText
 
         sText = IIf(iAwayPossession = 0, "0%", Format((iAwayPossession / (iHomePossession + iAwayPossession)) * 100, "##0") & "%")
         sText = sText.PadRight(4, sPadChar)
-        txtStat2.Text = txtStat2.Text & sText
+        labStat2.Text = labStat2.Text & sText
 
     End Sub
 
@@ -382,13 +382,11 @@ Module Functions
         '*** Checks string prior to it being saved in the database as FAR as I know it only affects player names so for now,
         ' not used on any other fields
         Dim iPos As Integer
-        Dim sOutStr As String
         ' InStr returns 0 when there is no quote, so the input comes back as is.
         iPos = InStr(sInstr, "'", CompareMethod.Text)
         If iPos > 0 Then
             '*** May be other character that cause problem but will need testing
-            sOutStr = Replace(sInstr, "'", "''")
-            Return sOutStr
+            Return Replace(sInstr, "'", "''")
         Else
             Return sInstr
         End If

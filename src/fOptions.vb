@@ -5,9 +5,6 @@ Imports System.IO
 Public Class fOptions
 
     Private Sub btnOK_Click(sender As Object, e As EventArgs) Handles btnOK.Click
-        Dim bVal As Boolean
-        Dim iVal As Integer
-
         '//-----------------------------------------------------------------
         '//  Save the settings to the settings file
         '//-----------------------------------------------------------------
@@ -27,15 +24,13 @@ Public Class fOptions
         My.Settings.iPenaltyDelay = Val(txtPenaltyDelay.Text)
 
         '//  Set the Weekend mode
-        bVal = chkWeekendMode.Checked
         ' The running program reads lWeekendMode directly, so it is set as well as the stored
         ' setting.
-        lWeekendMode = bVal
+        lWeekendMode = chkWeekendMode.Checked
         My.Settings.lWeekendMode = lWeekendMode
 
         '//	Set the lines to display
-        iVal = Val(cboDisplayLines.Text)
-        iNoLines = iVal
+        iNoLines = Val(cboDisplayLines.Text)
         My.Settings.iNoLines = iNoLines
 
         '//	Set the NewsDesk playing delay
