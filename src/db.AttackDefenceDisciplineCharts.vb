@@ -18,7 +18,6 @@ Partial Module db
         Dim sqlStatement As String
         Dim sqlDataReader As SQLiteDataReader
         Dim oChart As Chart
-        Dim oErr As System.Exception
 
         ' A single session compares raw rows, while the other branch sums each team's rows up to
         ' and including iSessionNo. Both branches must return the team name followed by the three
@@ -104,11 +103,10 @@ Partial Module db
             ' A row that cannot be read as text plus integers is passed over, and the loop goes on
             ' to the next team instead of stopping the chart.
             Try
-                oChart.Series("Total shots").Points.AddXY(sqlDataReader.GetString(0).ToString, sqlDataReader.GetInt32(1))
-                oChart.Series("On target").Points.AddXY(sqlDataReader.GetString(0).ToString, sqlDataReader.GetInt32(2))
-                oChart.Series("Goals scored").Points.AddXY(sqlDataReader.GetString(0).ToString, sqlDataReader.GetInt32(3))
+                oChart.Series("Total shots").Points.AddXY(sqlDataReader.GetString(0), sqlDataReader.GetInt32(1))
+                oChart.Series("On target").Points.AddXY(sqlDataReader.GetString(0), sqlDataReader.GetInt32(2))
+                oChart.Series("Goals scored").Points.AddXY(sqlDataReader.GetString(0), sqlDataReader.GetInt32(3))
             Catch ex As System.Exception
-                oErr = ex
             End Try
         End While
         ' The reader is closed before sqlCon runs the next query.
@@ -181,9 +179,8 @@ Partial Module db
         While sqlDataReader.Read
             Try
                 ' The value is read with GetInt32, so the plotted percentage is a whole number.
-                oChart.Series("Conversion").Points.AddXY(sqlDataReader.GetString(0).ToString, sqlDataReader.GetInt32(1))
+                oChart.Series("Conversion").Points.AddXY(sqlDataReader.GetString(0), sqlDataReader.GetInt32(1))
             Catch ex As System.Exception
-                Dim oErr2 As System.Exception = ex
             End Try
         End While
         sqlDataReader.Close()
@@ -201,7 +198,6 @@ Partial Module db
         Dim sqlStatement As String
         Dim sqlDataReader As SQLiteDataReader
         Dim oChart As Chart
-        Dim oErr As System.Exception
 
         If lThisSessionOnly Then
             '***select defence for just this session
@@ -275,11 +271,10 @@ Partial Module db
 
         While sqlDataReader.Read
             Try
-                oChart.Series("Shots conceded").Points.AddXY(sqlDataReader.GetString(0).ToString, sqlDataReader.GetInt32(1))
-                oChart.Series("On-Target conceded").Points.AddXY(sqlDataReader.GetString(0).ToString, sqlDataReader.GetInt32(2))
-                oChart.Series("Goals conceded").Points.AddXY(sqlDataReader.GetString(0).ToString, sqlDataReader.GetInt32(3))
+                oChart.Series("Shots conceded").Points.AddXY(sqlDataReader.GetString(0), sqlDataReader.GetInt32(1))
+                oChart.Series("On-Target conceded").Points.AddXY(sqlDataReader.GetString(0), sqlDataReader.GetInt32(2))
+                oChart.Series("Goals conceded").Points.AddXY(sqlDataReader.GetString(0), sqlDataReader.GetInt32(3))
             Catch ex As System.Exception
-                oErr = ex
             End Try
         End While
         sqlDataReader.Close()
@@ -347,9 +342,8 @@ Partial Module db
 
         While sqlDataReader.Read
             Try
-                oChart.Series("Saves").Points.AddXY(sqlDataReader.GetString(0).ToString, sqlDataReader.GetInt32(1))
+                oChart.Series("Saves").Points.AddXY(sqlDataReader.GetString(0), sqlDataReader.GetInt32(1))
             Catch ex As System.Exception
-                Dim oErr2 As System.Exception = ex
             End Try
         End While
         sqlDataReader.Close()
@@ -367,7 +361,6 @@ Partial Module db
         Dim sqlStatement As String
         Dim sqlDataReader As SQLiteDataReader
         Dim oChart As Chart
-        Dim oErr As System.Exception
 
         If lThisSessionOnly Then
             '***select discipline for just this session
@@ -487,9 +480,8 @@ Partial Module db
             Try
                 ' Zero values are skipped so that teams with nothing recorded do not add an empty
                 ' labelled slice. The doughnut can therefore show fewer than ten teams.
-                If sqlDataReader.GetInt32(1) > 0 Then oChart.Series("Discipline").Points.AddXY(sqlDataReader.GetString(0).ToString, sqlDataReader.GetInt32(1))
+                If sqlDataReader.GetInt32(1) > 0 Then oChart.Series("Discipline").Points.AddXY(sqlDataReader.GetString(0), sqlDataReader.GetInt32(1))
             Catch ex As System.Exception
-                oErr = ex
             End Try
         End While
         sqlDataReader.Close()

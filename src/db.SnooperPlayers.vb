@@ -32,15 +32,15 @@ Partial Module db
 
         ' Check if the player type is a substitute (according to new symbol definitions Versions 14.22)
 
-        Dim sSubstitute As String = "--"
+        Dim sArea As String = "--"
         ' Option Compare Text makes these matches case-insensitive, so "gk" also maps to "GK". Any
         ' other type, including Nothing, leaves "--". Only these fixed values are placed straight
         ' into the SQL text.
         Select Case sPlayertype
-            Case "GK" : sSubstitute = "GK"
-            Case "SW", "DF", "DF/A" : sSubstitute = "DF"
-            Case "MF", "UT", "MF/A", "MF/G", "MF/D", "MF/A/D" : sSubstitute = "MF"
-            Case "FW", "FWS", "FWT", "WG" : sSubstitute = "FW"
+            Case "GK" : sArea = "GK"
+            Case "SW", "DF", "DF/A" : sArea = "DF"
+            Case "MF", "UT", "MF/A", "MF/G", "MF/D", "MF/A/D" : sArea = "MF"
+            Case "FW", "FWS", "FWT", "WG" : sArea = "FW"
         End Select
 
         ' Check if player is already in database (not just the team)
@@ -88,7 +88,7 @@ Partial Module db
                     ' Str gives a leading space for non-negative numbers, for example " 25". That
                     ' space sits harmlessly inside the SQL. LastUpdated is set to the current
                     ' "SSss" string, for example season 3, session 7 gives "0307".
-                    sSql = "UPDATE Players SET Area = '" & sSubstitute & "', PlayerType = @PlayerType, PlayerAge = " & Str(iPlayerAge) & ", PlayerLevel = " & Str(iPlayerLevel) & ", PlayerCategory = @PlayerCategory, IsStar = " & IIf(lIsStar, "True", "False") & ", " &
+                    sSql = "UPDATE Players SET Area = '" & sArea & "', PlayerType = @PlayerType, PlayerAge = " & Str(iPlayerAge) & ", PlayerLevel = " & Str(iPlayerLevel) & ", PlayerCategory = @PlayerCategory, IsStar = " & IIf(lIsStar, "True", "False") & ", " &
                         "LastUpdated = '" & Format(Functions.iSeasonNo, "00") & Format(Functions.iSessionNo, "00") & "'," &
                         "LastSeen = @LastSeen " &
                         "WHERE PlayerID = @PlayerID;"
@@ -115,7 +115,7 @@ Partial Module db
             dr.Close()
             ' The player isn't in the Players database yet - so add them here
             sSql = "INSERT INTO Players (PlayerID, TeamID, PlayerName, Area, PlayerType, PlayerAge, PlayerLevel, PlayerCategory, IsStar, LastUpdated, LastSeen, Created, CreatedDate ) VALUES (" &
-                "@PlayerID, @TeamID, @PlayerName, '" & sSubstitute & "', @PlayerType, " & Str(iPlayerAge) & ", " & Str(iPlayerLevel) & ", @PlayerCategory, " & IIf(lIsStar, "True", "False") & ", " &
+                "@PlayerID, @TeamID, @PlayerName, '" & sArea & "', @PlayerType, " & Str(iPlayerAge) & ", " & Str(iPlayerLevel) & ", @PlayerCategory, " & IIf(lIsStar, "True", "False") & ", " &
                 "'" & Format(Functions.iSeasonNo, "00") & Format(Functions.iSessionNo, "00") & "'," &
                 "'" & Format(Functions.iSeasonNo, "00") & Format(Functions.iSessionNo, "00") & "'," &
                 "'" & Format(Functions.iSeasonNo, "00") & Format(Functions.iSessionNo, "00") & "'," &
@@ -170,12 +170,12 @@ Partial Module db
 
         ' Check if the player type is a substitute (according to new symbol definitions Versions 14.22)
 
-        Dim sSubstitute As String = "--"
+        Dim sArea As String = "--"
         Select Case sPlayertype
-            Case "GK" : sSubstitute = "GK"
-            Case "SW", "DF", "DF/A" : sSubstitute = "DF"
-            Case "MF", "UT", "MF/A", "MF/G", "MF/D", "MF/A/D" : sSubstitute = "MF"
-            Case "FW", "FWS", "FWT", "WG" : sSubstitute = "FW"
+            Case "GK" : sArea = "GK"
+            Case "SW", "DF", "DF/A" : sArea = "DF"
+            Case "MF", "UT", "MF/A", "MF/G", "MF/D", "MF/A/D" : sArea = "MF"
+            Case "FW", "FWS", "FWT", "WG" : sArea = "FW"
         End Select
 
         ' Check if player is already in database (not just the team)
@@ -245,7 +245,7 @@ Partial Module db
 
                     ' The existing row is renamed in place rather than copied, so it keeps its
                     ' Created and CreatedDate values.
-                    sSql = "UPDATE Players SET PlayerID = @ToPlayerID, TeamID = @TeamID, Area = '" & sSubstitute & "', PlayerType = @PlayerType, PlayerAge = " & Str(iPlayerAge) & ", PlayerLevel = " & Str(iPlayerLevel) & ", PlayerCategory = @PlayerCategory, IsStar = " & IIf(lIsStar, "True", "False") & ", " &
+                    sSql = "UPDATE Players SET PlayerID = @ToPlayerID, TeamID = @TeamID, Area = '" & sArea & "', PlayerType = @PlayerType, PlayerAge = " & Str(iPlayerAge) & ", PlayerLevel = " & Str(iPlayerLevel) & ", PlayerCategory = @PlayerCategory, IsStar = " & IIf(lIsStar, "True", "False") & ", " &
                         "LastUpdated = '" & Format(Functions.iSeasonNo, "00") & Format(Functions.iSessionNo, "00") & "'," &
                         "LastSeen = @LastSeen " &
                         "WHERE PlayerID = @FromPlayerID;"
@@ -325,7 +325,7 @@ Partial Module db
                             sLastSeen = Format(Functions.iSeasonNo, "00") & Format(Functions.iSessionNo, "00")
                         End If
                     End If
-                    sSql = "UPDATE Players SET TeamID = @TeamID, Area = '" & sSubstitute & "', PlayerType = @PlayerType, PlayerAge = " & Str(iPlayerAge) & ", PlayerLevel = " & Str(iPlayerLevel) & ", PlayerCategory = @PlayerCategory, IsStar = " & IIf(lIsStar, "True", "False") & ", " &
+                    sSql = "UPDATE Players SET TeamID = @TeamID, Area = '" & sArea & "', PlayerType = @PlayerType, PlayerAge = " & Str(iPlayerAge) & ", PlayerLevel = " & Str(iPlayerLevel) & ", PlayerCategory = @PlayerCategory, IsStar = " & IIf(lIsStar, "True", "False") & ", " &
                         "LastUpdated = '" & Format(Functions.iSeasonNo, "00") & Format(Functions.iSessionNo, "00") & "'," &
                         "LastSeen = @LastSeen " &
                         "WHERE PlayerID = @PlayerID;"
@@ -349,7 +349,7 @@ Partial Module db
             dr.Close()
             ' The player isn't in the Players database yet - so add them here
             sSql = "INSERT INTO Players (PlayerID, TeamID,  PlayerName, Area, PlayerType, PlayerAge, PlayerLevel, PlayerCategory, IsStar, LastUpdated, LastSeen, Created, CreatedDate ) VALUES (" &
-                "@PlayerID, @TeamID, @PlayerName, '" & sSubstitute & "', @PlayerType, " & Str(iPlayerAge) & ", " & Str(iPlayerLevel) & ", @PlayerCategory, " & IIf(lIsStar, "True", "False") & ", " &
+                "@PlayerID, @TeamID, @PlayerName, '" & sArea & "', @PlayerType, " & Str(iPlayerAge) & ", " & Str(iPlayerLevel) & ", @PlayerCategory, " & IIf(lIsStar, "True", "False") & ", " &
                 "'" & Format(Functions.iSeasonNo, "00") & Format(Functions.iSessionNo, "00") & "'," &
                 "'" & Format(Functions.iSeasonNo, "00") & Format(Functions.iSessionNo, "00") & "'," &
                 "'" & Format(Functions.iSeasonNo, "00") & Format(Functions.iSessionNo, "00") & "'," &

@@ -9,13 +9,13 @@ Partial Module db
         Dim sSql As String                  'SQLite command
         Dim cmdDb As SQLiteCommand          'SQLite command
         Dim readerDb As SQLiteDataReader
-        Dim sPlayerId As String
+        Dim sTeamKey As String
         'If sTeamName > 15 truncate
         If Len(sTeamName) > 15 Then sTeamName = Left$(sTeamName, 15)
         'If sTeamName < 15 pad
         If Len(sTeamName) < 15 Then sTeamName = sTeamName.PadRight(15, CChar(" "))
-        sPlayerId = sLeagueKey & UCase(sTeamName)
-        sPlayerId = CheckSqlString(sPlayerId)
+        sTeamKey = sLeagueKey & UCase(sTeamName)
+        sTeamKey = CheckSqlString(sTeamKey)
         'If sPlayerName > 15 truncate
         If Len(sPlayerName) > 15 Then sPlayerName = Left$(sPlayerName, 15)
         'If sPlayerName < 15 pad
@@ -24,7 +24,7 @@ Partial Module db
         sPlayerName = CheckSqlString(UCase(sPlayerName))
         sComment = CheckSqlString(sComment)
         sSql = "INSERT INTO Events (EventID, PlayerID, Created, CreatedDate, ProgEvent, Comment ) " &
-            "VALUES (" & Str(iNextSSEvent) & ", '" & sPlayerId & sPlayerName & "', '" & Format(iSeasonNo, "00") & Format(iSessionNo, "00") &
+            "VALUES (" & Str(iNextSSEvent) & ", '" & sTeamKey & sPlayerName & "', '" & Format(iSeasonNo, "00") & Format(iSessionNo, "00") &
             "','" & Format(Now, "dd/MM/yy") & "', " & If(lProgEvent, "True", "False") & ", '" & sComment & "');"
         Try
             cmdDb = sqlCon.CreateCommand()
@@ -311,13 +311,13 @@ Partial Module db
         Dim sSql As String                  'SQLIte command statement
         Dim cmdDb As SQLiteCommand          'SQLite command
         Dim readerDb As SQLiteDataReader    'SQL record
-        Dim sPlayerId As String
+        Dim sTeamKey As String
         'If sTeamName > 15 truncate
         If Len(sTeamName) > 15 Then sTeamName = Left$(sTeamName, 15)
         'If sTeamName < 15 pad
         If Len(sTeamName) < 15 Then sTeamName = sTeamName.PadRight(15, CChar(" "))
-        sPlayerId = sLeagueKey & UCase(sTeamName)
-        sPlayerId = CheckSqlString(sPlayerId)
+        sTeamKey = sLeagueKey & UCase(sTeamName)
+        sTeamKey = CheckSqlString(sTeamKey)
         'If sPlayerName > 15 truncate
         If Len(sPlayerName) > 15 Then sPlayerName = Left$(sPlayerName, 15)
         'If sPlayerName < 15 pad
@@ -326,7 +326,7 @@ Partial Module db
         sNewComment = CheckSqlString(sNewComment)
         sOldComment = CheckSqlString(sOldComment)
         sSql = "UPDATE Events SET Comment = '" & sNewComment & "' " &
-            "WHERE PlayerID = '" & sPlayerId & sPlayerName & "' AND Comment = '" & sOldComment & "';"
+            "WHERE PlayerID = '" & sTeamKey & sPlayerName & "' AND Comment = '" & sOldComment & "';"
         Try
             cmdDb = sqlCon.CreateCommand()
             cmdDb.CommandText = sSql
@@ -342,13 +342,13 @@ Partial Module db
         Dim sSql As String                  'SQLIte command statement
         Dim cmdDb As SQLiteCommand          'SQLite command
         Dim readerDb As SQLiteDataReader    'SQL record
-        Dim sPlayerId As String
+        Dim sTeamKey As String
         'If sTeamName > 15 truncate
         If Len(sTeamName) > 15 Then sTeamName = Left$(sTeamName, 15)
         'If sTeamName < 15 pad
         If Len(sTeamName) < 15 Then sTeamName = sTeamName.PadRight(15, CChar(" "))
-        sPlayerId = sLeagueKey & UCase(sTeamName)
-        sPlayerId = CheckSqlString(sPlayerId)
+        sTeamKey = sLeagueKey & UCase(sTeamName)
+        sTeamKey = CheckSqlString(sTeamKey)
         'If sPlayerName > 15 truncate
         If Len(sPlayerName) > 15 Then sPlayerName = Left$(sPlayerName, 15)
         'If sPlayerName < 15 pad
@@ -356,7 +356,7 @@ Partial Module db
         sPlayerName = CheckSqlString(UCase(sPlayerName))
         sComment = CheckSqlString(sComment)
         sSql = "DELETE from Events " &
-            "WHERE PlayerID = '" & sPlayerId & sPlayerName & "' AND Comment = '" & sComment & "';"
+            "WHERE PlayerID = '" & sTeamKey & sPlayerName & "' AND Comment = '" & sComment & "';"
         Try
             cmdDb = sqlCon.CreateCommand()
             cmdDb.CommandText = sSql

@@ -24,18 +24,18 @@ Partial Module db
         Dim sTeamName As String
         Dim iAge As Integer
         Dim iRating As Integer
-        Dim sClub As String
-        Dim sCountry As String
-        Dim blnRightWinger As Boolean
+        Dim sPlayerType As String
+        Dim sPlayerCategory As String
+        Dim lIsStar As Boolean
 
-        Dim sAuctionFrom As String
+        Dim sFromTeamName As String
         Dim sDescription As String = ""
 
         Dim sHomeTeam As String = ""
         Dim sAwayTeam As String = ""
         Dim sHomeStatus As String = ""
         Dim sAwayStatus As String = ""
-        Dim sNextRecord As String
+        Dim sGoalMinutes As String
 
 
         Do While stuFile.Peek <> -1
@@ -100,11 +100,11 @@ Partial Module db
                     Case "INTSQUAD"
 
                         sPlayerName = ""
-                        sClub = ""
+                        sPlayerType = ""
                         iAge = 0
                         iRating = 0
-                        sCountry = ""
-                        blnRightWinger = False
+                        sPlayerCategory = ""
+                        lIsStar = False
                         sTeamName = ""
                         ' Fields are reset before each row so a short row never carries values
                         ' from the previous player.
@@ -128,7 +128,7 @@ Partial Module db
                             End If
                             iPos = InStr(sLine, vbTab, CompareMethod.Text)
                             If iPos > 1 Then
-                                sClub = Left(sLine, iPos - 1)
+                                sPlayerType = Left(sLine, iPos - 1)
                                 sLine = Mid(sLine, iPos + 1)
                             End If
                             iPos = InStr(sLine, vbTab, CompareMethod.Text)
@@ -144,19 +144,19 @@ Partial Module db
                                     ' Only the flag is derived from the threshold of 12; the
                                     ' rating itself is stored unchanged.
                                     If iRating > 12 Then
-                                        blnRightWinger = True
+                                        lIsStar = True
                                     Else
-                                        blnRightWinger = False
+                                        lIsStar = False
                                     End If
                                     sLine = Mid(sLine, iPos + 1)
                                 End If
                             End If
                             iPos = InStr(sLine, vbTab, CompareMethod.Text)
                             If iPos > 1 Then
-                                sCountry = Left(sLine, iPos - 1)
+                                sPlayerCategory = Left(sLine, iPos - 1)
                                 sLine = Mid(sLine, iPos + 1)
                             ElseIf iPos = 1 Then
-                                sCountry = "---"
+                                sPlayerCategory = "---"
                                 sLine = Mid(sLine, iPos + 1)
                             End If 'Added for guys with no club
                             ' Whatever follows the last tab is the team. A single character is
@@ -167,7 +167,7 @@ Partial Module db
                             ' DbSSAddTeam only inserts when the key is missing, so calling it for
                             ' every row adds each team once.
                             DbSSAddTeam(sTeamName)
-                            DbSSAddPlayer(sPlayerName, sTeamName, sClub, iAge, iRating, sCountry, blnRightWinger)
+                            DbSSAddPlayer(sPlayerName, sTeamName, sPlayerType, iAge, iRating, sPlayerCategory, lIsStar)
                             DbSSAddEvent(sTeamName, sPlayerName, sDescription, True)
                         End If
 
@@ -177,11 +177,11 @@ Partial Module db
                         If lineNo > 5 Then 'only parse actual auction results, not list of players
 
                             sPlayerName = ""
-                            sClub = ""
+                            sPlayerType = ""
                             iAge = 0
                             iRating = 0
-                            sCountry = ""
-                            blnRightWinger = False
+                            sPlayerCategory = ""
+                            lIsStar = False
                             sTeamName = ""
                             sDescription = ""
                             If Len(sLine) < 1 Then Exit Select
@@ -200,13 +200,13 @@ Partial Module db
 
                                 iPos = InStr(sLine, vbTab, CompareMethod.Text)
                                 If iPos > 1 Then
-                                    sClub = Left(sLine, iPos - 1)
+                                    sPlayerType = Left(sLine, iPos - 1)
                                     sLine = Mid(sLine, iPos + 1)
                                 End If
 
                                 iPos = InStr(sLine, vbTab, CompareMethod.Text)
                                 ' Auction rows order their fields differently from squad rows:
-                                ' club, age and rating, player, team, price.
+                                ' type, age and rating, player, team, price.
                                 If iPos > 1 Then
                                     'resolve age & rating from the following:- 17  6 or 17  
                                     If IsNumeric(Left(sLine, 2)) Then
@@ -216,9 +216,9 @@ Partial Module db
                                         If iPos > 1 Then
                                             iRating = Val(Left(sLine, iPos - 1))
                                             If iRating > 12 Then
-                                                blnRightWinger = True
+                                                lIsStar = True
                                             Else
-                                                blnRightWinger = False
+                                                lIsStar = False
                                             End If
                                             sLine = Mid(sLine, iPos + 1)
                                         End If
@@ -267,7 +267,7 @@ Partial Module db
                                 End If
 
                                 DbSSAddTeam(sTeamName)
-                                DbSSAddPlayer(sPlayerName, sTeamName, sClub, iAge, iRating, sCountry, blnRightWinger)
+                                DbSSAddPlayer(sPlayerName, sTeamName, sPlayerType, iAge, iRating, sPlayerCategory, lIsStar)
                                 DbSSAddEvent(sTeamName, sPlayerName, sDescription, True)
 
                             End If
@@ -400,9 +400,9 @@ Partial Module db
                                         sPlayerName = Left(sLine, iPos - 1)
                                         iPos = InStrRev(sPlayerName, " ", -1, CompareMethod.Text)
                                         If iPos > 0 Then
-                                            sNextRecord = Mid(sPlayerName, (iPos + 1))
+                                            sGoalMinutes = Mid(sPlayerName, (iPos + 1))
                                             sPlayerName = Left(sPlayerName, (iPos - 1))
-                                            Dim iCountGoals As Integer = sNextRecord.Split(",").Length
+                                            Dim iCountGoals As Integer = sGoalMinutes.Split(",").Length
                                             DbSSAddEvent(sHomeTeam, sPlayerName, "Scored " & Trim(Str(iCountGoals)) & " goal(s) in " & Trim(sHomeTeam) & " vs " & Trim(sAwayTeam), True)
                                         End If
 
@@ -476,9 +476,9 @@ Partial Module db
                                     sPlayerName = sLine
                                     iPos = InStrRev(sPlayerName, " ", -1, CompareMethod.Text)
                                     If iPos > 0 Then
-                                        sNextRecord = Mid(sPlayerName, (iPos + 1))
+                                        sGoalMinutes = Mid(sPlayerName, (iPos + 1))
                                         sPlayerName = Left(sPlayerName, (iPos - 1))
-                                        Dim iCountGoals As Integer = sNextRecord.Split(",").Length
+                                        Dim iCountGoals As Integer = sGoalMinutes.Split(",").Length
                                         DbSSAddEvent(sAwayTeam, sPlayerName, "Scored " & Trim(Str(iCountGoals)) & " goal(s) in " & Trim(sHomeTeam) & " vs " & Trim(sAwayTeam), True)
                                     End If
 
@@ -493,10 +493,10 @@ Partial Module db
                         If lineNo > 3 Then 'only parse actual transfer info, not mumbo-jumbo
 
                             sPlayerName = ""
-                            sClub = ""
+                            sPlayerType = ""
                             iAge = 0
                             iRating = 0
-                            sAuctionFrom = ""
+                            sFromTeamName = ""
                             sTeamName = ""
                             sDescription = ""
 
@@ -510,13 +510,13 @@ Partial Module db
 
                                 Dim iPos As Integer
                                 ' Expected shape after the tag: "<seller> sold <player>
-                                ' (<age>-<rating><club>) [S}] [R}] to <team> for <price>". For
-                                ' "Rovers sold J Smith (24-11 Leeds) to City for 1.2M" this gives
-                                ' seller "Rovers", player "J Smith", age 24, rating 11, club
-                                ' "Leeds" and team "City".
+                                ' (<age>-<rating><type>) [S}] [R}] to <team> for <price>". For
+                                ' "Rovers sold J Smith (24-11 GK) to City for 1.2M" this gives
+                                ' seller "Rovers", player "J Smith", age 24, rating 11, type
+                                ' "GK" and team "City".
                                 iPos = InStr(sLine, " sold ", CompareMethod.Text)
                                 If iPos > 0 Then
-                                    sAuctionFrom = Trim(Left(sLine, iPos - 1))
+                                    sFromTeamName = Trim(Left(sLine, iPos - 1))
                                     sLine = Mid(sLine, iPos + 6)
                                 End If
 
@@ -535,7 +535,7 @@ Partial Module db
 
                                     ' The rating is read from at most two characters after the
                                     ' hyphen. Val stops at the space for a one-digit rating, so "9
-                                    ' Leeds)" gives 9 and leaves "Leeds)".
+                                    ' GK)" gives 9 and leaves "GK)".
                                     iRating = Val(Left(sLine, 2))
                                     sLine = Mid(sLine, 3)
 
@@ -543,26 +543,26 @@ Partial Module db
 
                                 iPos = InStr(sLine, ")", CompareMethod.Text)
                                 If iPos > 0 Then
-                                    sClub = Trim(Left(sLine, iPos - 1))
+                                    sPlayerType = Trim(Left(sLine, iPos - 1))
                                     sLine = Mid(sLine, iPos + 1)
                                 End If
 
                                 iPos = InStr(sLine, "S}", CompareMethod.Text)
                                 If iPos > 0 Then
-                                    sCountry = "P/S"
+                                    sPlayerCategory = "P/S"
                                     sLine = Mid(sLine, iPos + 2)
                                 Else
-                                    sCountry = "---"
+                                    sPlayerCategory = "---"
                                 End If
 
                                 ' R} is only searched in the text left after any S}, so a flag
                                 ' placed before S} is not seen.
                                 iPos = InStr(sLine, "R}", CompareMethod.Text)
                                 If iPos > 0 Then
-                                    blnRightWinger = True
+                                    lIsStar = True
                                     sLine = Mid(sLine, iPos + 2)
                                 Else
-                                    blnRightWinger = False
+                                    lIsStar = False
                                 End If
 
                                 iPos = InStr(sLine, "to ", CompareMethod.Text)
@@ -581,8 +581,8 @@ Partial Module db
                                 'so we test that the destination team and the player name are both present
                                 If Len(sTeamName) > 0 And Len(sPlayerName) > 0 Then
                                     DbSSAddTeam(sTeamName)
-                                    DbSSMovePlayer(sPlayerName, sAuctionFrom, sTeamName, sClub, iAge, iRating, sCountry, blnRightWinger)
-                                    sDescription = "Transferred from " & Trim(sAuctionFrom) & " to " & Trim(sTeamName)
+                                    DbSSMovePlayer(sPlayerName, sFromTeamName, sTeamName, sPlayerType, iAge, iRating, sPlayerCategory, lIsStar)
+                                    sDescription = "Transferred from " & Trim(sFromTeamName) & " to " & Trim(sTeamName)
                                     DbSSAddEvent(sTeamName, sPlayerName, sDescription, True)
                                 End If
                             End If

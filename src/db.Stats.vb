@@ -213,7 +213,7 @@ Partial Module db
 
         Dim dtStats As New DataTable
 
-        Dim SqliteCmd, SQLString As String
+        Dim sSQL, SQLString As String
 
         ' The report kind follows the radio buttons on oStats: attacking, defensive, otherwise
         ' discipline.
@@ -222,50 +222,50 @@ Partial Module db
                 ' Both operands are integers, so SQLite divides whole numbers before the cast: 7
                 ' on target from 9 shots gives 700 / 9 = 77, not 77.78. A team with no shots
                 ' divides by zero, which SQLite returns as NULL, so the cell is empty.
-                SqliteCmd = "SELECT TeamName, Matches, ShotsFor as 'Total Shots', OnTargetFor as 'On target', cast (OnTargetFor * 100 / shotsfor as decimal (10,2))  as 'OnTarget (%)',  goalsfor As 'Goals',  cast (goalsFor * 100 / shotsfor as decimal (10,2)) as 'goals (%)' From TeamStats "
+                sSQL = "SELECT TeamName, Matches, ShotsFor as 'Total Shots', OnTargetFor as 'On target', cast (OnTargetFor * 100 / shotsfor as decimal (10,2))  as 'OnTarget (%)',  goalsfor As 'Goals',  cast (goalsFor * 100 / shotsfor as decimal (10,2)) as 'goals (%)' From TeamStats "
             ElseIf oStats.rbDefensiveStats.Checked Then
                 ' Saved means shots on target that were not goals. A team that faced none on
                 ' target gets a NULL percentage.
-                SqliteCmd = "SELECT TeamName, Matches, ShotsAgainst as 'Total Shots', OnTargetAgainst as 'On target', OnTargetAgainst - GoalsAgainst as 'Saved', cast ((OnTargetAgainst - GoalsAgainst) * 100 / OnTargetAgainst As Decimal (10,2))  As 'Saved (%)',  goalsagainst As 'Goals Conceded' From TeamStats "
+                sSQL = "SELECT TeamName, Matches, ShotsAgainst as 'Total Shots', OnTargetAgainst as 'On target', OnTargetAgainst - GoalsAgainst as 'Saved', cast ((OnTargetAgainst - GoalsAgainst) * 100 / OnTargetAgainst As Decimal (10,2))  As 'Saved (%)',  goalsagainst As 'Goals Conceded' From TeamStats "
             Else
                 ' Disciplinary points are 10 per red and 4 per yellow, so one red and two yellows
                 ' give 18.
-                SqliteCmd = "SELECT TeamName, Matches, (RedFor * 10) + (YellowFor * 4 ) as 'DPs conceded', (RedAgainst * 10) + (YellowAgainst * 4 ) as 'Opponent DPs', RedFor as 'Reds conceded', RedAgainst as 'Opponent reds', YellowFor as 'Yellows conceded', YellowAgainst as 'Opponent yellows', InjuriesCaused as 'Injuries caused', InjuriesReceived as 'Injuries received', PenaltiesConceded as 'Penalties conceded', PenaltiesReceived as 'Penalties received', OwnGoalsConceded as 'Own goals conceded', OwnGoalsReceived as 'Own goals scored' From TeamStats "
+                sSQL = "SELECT TeamName, Matches, (RedFor * 10) + (YellowFor * 4 ) as 'DPs conceded', (RedAgainst * 10) + (YellowAgainst * 4 ) as 'Opponent DPs', RedFor as 'Reds conceded', RedAgainst as 'Opponent reds', YellowFor as 'Yellows conceded', YellowAgainst as 'Opponent yellows', InjuriesCaused as 'Injuries caused', InjuriesReceived as 'Injuries received', PenaltiesConceded as 'Penalties conceded', PenaltiesReceived as 'Penalties received', OwnGoalsConceded as 'Own goals conceded', OwnGoalsReceived as 'Own goals scored' From TeamStats "
             End If
             ' Str leaves a leading space before the session number, which SQL ignores.
-            SqliteCmd = SqliteCmd & "Where League = @League AND SessionNo = " & Str(iSessionNo)
+            sSQL = sSQL & "Where League = @League AND SessionNo = " & Str(iSessionNo)
             If lIgnoreNonLeague Then
-                SqliteCmd = SqliteCmd & " AND NonLeague = False"
+                sSQL = sSQL & " AND NonLeague = False"
             End If
-            SQLString = SqliteCmd & " ORDER BY teamName;"
+            SQLString = sSQL & " ORDER BY teamName;"
 
         Else
             If oStats.rbAttackingStats.Checked Then
                 ' Each column sums the team's rows over every session of the league before
                 ' dividing, so sessions with more shots weigh more in the percentage.
-                SqliteCmd = "SELECT TeamName, SUM(Matches) as Matches, SUM(ShotsFor) as 'Total Shots', SUM(OnTargetFor) as 'On target', cast (SUM(OnTargetFor) * 100 / SUM(shotsfor) as decimal (10,2))  as 'OnTarget (%)',  SUM(goalsfor) As 'Goals',  cast (SUM(goalsFor) * 100 / SUM(shotsfor) as decimal (10,2)) as 'goals (%)' From TeamStats "
+                sSQL = "SELECT TeamName, SUM(Matches) as Matches, SUM(ShotsFor) as 'Total Shots', SUM(OnTargetFor) as 'On target', cast (SUM(OnTargetFor) * 100 / SUM(shotsfor) as decimal (10,2))  as 'OnTarget (%)',  SUM(goalsfor) As 'Goals',  cast (SUM(goalsFor) * 100 / SUM(shotsfor) as decimal (10,2)) as 'goals (%)' From TeamStats "
             ElseIf oStats.rbDefensiveStats.Checked Then
-                SqliteCmd = "SELECT TeamName, SUM(Matches) as Matches, SUM(ShotsAgainst) as 'Total Shots', SUM(OnTargetAgainst) as 'On target', SUM(OnTargetAgainst) - SUM(GoalsAgainst) as 'Saved', cast ((SUM(OnTargetAgainst) - SUM(GoalsAgainst)) * 100 / SUM(OnTargetAgainst) As Decimal (10,2))  As 'Saved (%)',  SUM(goalsagainst) As 'Goals Conceded' From TeamStats "
+                sSQL = "SELECT TeamName, SUM(Matches) as Matches, SUM(ShotsAgainst) as 'Total Shots', SUM(OnTargetAgainst) as 'On target', SUM(OnTargetAgainst) - SUM(GoalsAgainst) as 'Saved', cast ((SUM(OnTargetAgainst) - SUM(GoalsAgainst)) * 100 / SUM(OnTargetAgainst) As Decimal (10,2))  As 'Saved (%)',  SUM(goalsagainst) As 'Goals Conceded' From TeamStats "
             Else
-                SqliteCmd = "SELECT TeamName, SUM(Matches) as Matches, (SUM(RedFor) * 10) + (SUM(YellowFor) * 4 ) as 'DPs conceded', (SUM(RedAgainst) * 10) + (SUM(YellowAgainst) * 4 ) as 'Opponent DPs', SUM(RedFor) as 'Reds conceded', SUM(RedAgainst) as 'Opponent reds', SUM(YellowFor) as 'Yellows conceded', SUM(YellowAgainst) as 'Opponent yellows', SUM(InjuriesCaused) as 'Injuries caused', SUM(InjuriesReceived) as 'Injuries received', SUM(PenaltiesConceded) as 'Penalties conceded', SUM(PenaltiesReceived) as 'Penalties received', SUM(OwnGoalsConceded) as 'Own goals conceded', SUM(OwnGoalsReceived) as 'Own goals scored' From TeamStats "
+                sSQL = "SELECT TeamName, SUM(Matches) as Matches, (SUM(RedFor) * 10) + (SUM(YellowFor) * 4 ) as 'DPs conceded', (SUM(RedAgainst) * 10) + (SUM(YellowAgainst) * 4 ) as 'Opponent DPs', SUM(RedFor) as 'Reds conceded', SUM(RedAgainst) as 'Opponent reds', SUM(YellowFor) as 'Yellows conceded', SUM(YellowAgainst) as 'Opponent yellows', SUM(InjuriesCaused) as 'Injuries caused', SUM(InjuriesReceived) as 'Injuries received', SUM(PenaltiesConceded) as 'Penalties conceded', SUM(PenaltiesReceived) as 'Penalties received', SUM(OwnGoalsConceded) as 'Own goals conceded', SUM(OwnGoalsReceived) as 'Own goals scored' From TeamStats "
             End If
-            SqliteCmd = SqliteCmd & "Where League = @League "
+            sSQL = sSQL & "Where League = @League "
             If lIgnoreNonLeague Then
-                SqliteCmd = SqliteCmd & " AND NonLeague = False"
+                sSQL = sSQL & " AND NonLeague = False"
             End If
             ' Rows are grouped by name only, so a team's sessions merge into one line. The
             ' non-league filter applies to rows before grouping.
-            SQLString = SqliteCmd & " GROUP BY TeamName  ORDER BY teamName;"
+            SQLString = sSQL & " GROUP BY TeamName  ORDER BY teamName;"
 
         End If
 
-        Dim SqliteCmd2 As SQLiteCommand
-        SqliteCmd2 = sqlCon.CreateCommand()
-        SqliteCmd2.CommandText = SQLString
-        SqliteCmd2.Parameters.AddWithValue("@League", sLeagueKey)
+        Dim SqliteCmd As SQLiteCommand
+        SqliteCmd = sqlCon.CreateCommand()
+        SqliteCmd.CommandText = SQLString
+        SqliteCmd.Parameters.AddWithValue("@League", sLeagueKey)
 
         Dim SqliteDatareader As SQLiteDataReader
-        SqliteDatareader = SqliteCmd2.ExecuteReader()
+        SqliteDatareader = SqliteCmd.ExecuteReader()
 
         ' A load error is shown, so a partial or empty table is not taken for the full report.
         Try
@@ -275,7 +275,7 @@ Partial Module db
         End Try
 
         SqliteDatareader.Close()
-        SqliteCmd2.Dispose()
+        SqliteCmd.Dispose()
 
         Return dtStats
 

@@ -129,7 +129,7 @@ Partial Module db
                     ' Zero values are left out because they would add empty slices; rows whose
                     ' value cannot be read as an integer throw and are skipped by the Catch.
                     If sqlRdr.GetInt32(1) > 0 Then
-                        .Series("Discipline").Points.AddXY(sqlRdr.GetString(0).ToString, sqlRdr.GetInt32(1))
+                        .Series("Discipline").Points.AddXY(sqlRdr.GetString(0), sqlRdr.GetInt32(1))
                     End If
                 Catch ex As Exception
                     'ignore
@@ -293,7 +293,7 @@ Partial Module db
             While sqlRdr.Read
                 Try
                     If sqlRdr.GetInt32(1) > 0 Then
-                        .Series("Luck").Points.AddXY(sqlRdr.GetString(0).ToString, sqlRdr.GetInt32(1))
+                        .Series("Luck").Points.AddXY(sqlRdr.GetString(0), sqlRdr.GetInt32(1))
                     End If
                 Catch ex As Exception
                     'ignore
@@ -390,11 +390,9 @@ Partial Module db
                     iNextSSEvent = sqlRdr.GetInt32(0) + 1
                 Catch ex As Exception
                     DbSSInitialise = False
-                    Dim sMessage As String
                     ' Closed here because Exit Function skips the Close below.
                     sqlRdr.Close()
-                    sMessage = "Error trying to locate next eventID"
-                    MsgBox(sMessage, MsgBoxStyle.Exclamation, sProgTitle)
+                    MsgBox("Error trying to locate next eventID", MsgBoxStyle.Exclamation, sProgTitle)
                     Exit Function
                 End Try
             End While
