@@ -7,13 +7,13 @@ Public Class fSSPurge
 
         If cboSeason.SelectedIndex = -1 Then
             s = "You have not selected which season to purge from."
-            iResult = MsgBox(s, MsgBoxStyle.Exclamation, sProgTitle)
+            MsgBox(s, MsgBoxStyle.Exclamation, sProgTitle)
             Exit Sub
         End If
 
         If cboSession.SelectedIndex = -1 Then
             s = "You have not selected which session to purge from."
-            iResult = MsgBox(s, MsgBoxStyle.Exclamation, sProgTitle)
+            MsgBox(s, MsgBoxStyle.Exclamation, sProgTitle)
             Exit Sub
         End If
 
@@ -31,7 +31,7 @@ Public Class fSSPurge
         ' Returning here keeps the dialog open so another selection can be tried.
         If iPlayers = 0 Then
             s = "No players will be deleted/purged based upon that selection"
-            iResult = MsgBox(s, MsgBoxStyle.Exclamation, sProgTitle)
+            MsgBox(s, MsgBoxStyle.Exclamation, sProgTitle)
             Exit Sub
         End If
 
@@ -47,7 +47,7 @@ Public Class fSSPurge
         End If
 
         If ldbPurge(cboWhat.Text, iSeason, iSession) Then
-            iResult = MsgBox("Purge completed", MsgBoxStyle.Information, sProgTitle)
+            MsgBox("Purge completed", MsgBoxStyle.Information, sProgTitle)
         End If
 
         ' Tag becomes "Purged" whether or not ldbPurge reports success; No and Cancel leave it "".

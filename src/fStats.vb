@@ -6,22 +6,22 @@ Public Class fStats
     Private Sub TabControl1_DrawItem(sender As Object, e As DrawItemEventArgs) Handles TabControl1.DrawItem
         ' https://www.codeproject.com/Tips/93879/Controlling-tabpage-captions-alignment-inside-TabC
 
-        Dim tçControl1 As TabControl = sender
+        Dim tabCtl As TabControl = sender
         Dim gGraphics As Graphics = e.Graphics
-        Dim sTabText As String = tçControl1.TabPages(e.Index).Text
-        Dim sHeader As SizeF = gGraphics.MeasureString(sTabText, tçControl1.Font)
+        Dim sTabText As String = tabCtl.TabPages(e.Index).Text
+        Dim sz As SizeF = gGraphics.MeasureString(sTabText, tabCtl.Font)
         Dim iXPos As Integer = e.Bounds.Left + 6
         ' Centres the caption vertically, e.g. a tab 30 high with text 16 high starts the text 7
         ' below the top.
-        Dim iYpos As Integer = e.Bounds.Top + (e.Bounds.Height - sHeader.Height) / 2
+        Dim iYpos As Integer = e.Bounds.Top + (e.Bounds.Height - sz.Height) / 2
         Dim fFont As Font
         ' If tab is selected then change font color to blue
-        If tçControl1.SelectedIndex = e.Index Then
+        If tabCtl.SelectedIndex = e.Index Then
             fFont = New Font("Arial", 10, FontStyle.Bold)
             gGraphics.DrawString(sTabText, fFont, Brushes.Blue, iXPos, iYpos)
         Else
             fFont = New Font("Arial", 10, FontStyle.Regular)
-            If tçControl1.TabPages(e.Index).Enabled = True Then
+            If tabCtl.TabPages(e.Index).Enabled = True Then
                 gGraphics.DrawString(sTabText, fFont, Brushes.Black, iXPos, iYpos)
             Else
                 gGraphics.DrawString(sTabText, fFont, Brushes.Silver, iXPos, iYpos)

@@ -7,7 +7,7 @@ Partial Public Class fSuperSnooper
 
     Private Sub picAdd_Click(sender As Object, e As EventArgs) Handles picAdd.Click
 
-        Dim sType As String = ""
+        Dim sArea As String = ""
 
         If cboTeam.SelectedIndex = -1 Then
             MsgBox("You must select a team first...", vbOKOnly + vbExclamation, sProgTitle)
@@ -41,14 +41,14 @@ Partial Public Class fSuperSnooper
 
             ' Nothing is saved unless the dialog left "OK" in its Tag.
             If oEditForm.Tag = "OK" Then
-                Dim bResult As Boolean
+                Dim lAdded As Boolean
 
                 ' Non-numeric age or level text becomes 0 through Val.
-                bResult = db.DbSSAddPlayer(.txtPlayerName.Text, .cboTeam.Text, .cboPlayerType.Text,
+                lAdded = db.DbSSAddPlayer(.txtPlayerName.Text, .cboTeam.Text, .cboPlayerType.Text,
                                            CInt(Val(.cboPlayerAge.Text)), CInt(Val(.cboPlayerLevel.Text)),
                                             .cboPlayerCategory.Text, .chkStar.Checked)
 
-                If bResult = True Then
+                If lAdded = True Then
                     Dim sNote As String
 
                     ' Age 24, level 5, type "MF", category "X", star gives "Player manually
@@ -62,19 +62,19 @@ Partial Public Class fSuperSnooper
                     db.DbSSAddEvent(.cboTeam.Text, .txtPlayerName.Text, sNote, False)
 
                     ' Under Option Compare Text these matches ignore case. A type outside these
-                    ' lists leaves sType empty, and then no group is refreshed.
+                    ' lists leaves sArea empty, and then no group is refreshed.
                     Select Case .cboPlayerType.Text
                         Case Is = "GK"
-                            sType = "GK"
+                            sArea = "GK"
                         Case Is = "DF", "SW", "DF/A"
-                            sType = "DF"
+                            sArea = "DF"
                         Case Is = "MF", "MF/A", "MF/D", "MF/G", "MF/A/D", "UT"
-                            sType = "MF"
+                            sArea = "MF"
                         Case Is = "FW", "FWS", "FWT", "WG"
-                            sType = "FW"
+                            sArea = "FW"
                     End Select
 
-                    Select Case sType
+                    Select Case sArea
                         Case Is = "GK"
                             ' Adding a player resets this group to its first page and reloads it.
                             picBackGK.BackgroundImage = My.Resources.Disabled_Backward_icon
@@ -129,10 +129,10 @@ Partial Public Class fSuperSnooper
         If MsgBox(sQuestion, vbYesNo + vbQuestion, sProgTitle) = vbYes Then
             db.dbDeleteTeam(cboTeam.Text)
             ' Capture the index before clearing the selection, because setting -1 loses it.
-            Dim iValue As Integer = cboTeam.SelectedIndex
+            Dim iTeamIndex As Integer = cboTeam.SelectedIndex
             ' Clear the selection first so removing the item does not leave another team selected.
             cboTeam.SelectedIndex = -1
-            cboTeam.Items.RemoveAt(iValue)
+            cboTeam.Items.RemoveAt(iTeamIndex)
         End If
 
     End Sub

@@ -58,13 +58,13 @@ Partial Public Class fSuperSnooper
     End Sub
 
     Private Sub getPlayerEvents(player As Players)
-        Dim lCount As Integer
-        Dim vEvent(0) As String
-        db.dbGetEvents(player, vEvent)
+        Dim iCount As Integer
+        Dim sEvents(0) As String
+        db.dbGetEvents(player, sEvents)
         lstEvents.Items.Clear()
         ' The loop starts at 1, so element 0 of the filled array is never listed.
-        For lCount = 1 To vEvent.Length - 1
-            lstEvents.Items.Add(vEvent(lCount))
+        For iCount = 1 To sEvents.Length - 1
+            lstEvents.Items.Add(sEvents(iCount))
         Next
         ' Adding an event is enabled only after a player's events have been listed.
         cmdAddEvent.Enabled = True
@@ -181,15 +181,15 @@ Partial Public Class fSuperSnooper
             End If
         Next
     End Sub
-    Private Sub editPlayer(player As Players, sArea As String)
+    Private Sub editPlayer(player As Players, sOldArea As String)
 
         ' Captured before the dialog result overwrites sTeam, so the update can still locate the
         ' row under the team it was filed under.
         Dim sOldTeam As String = player.sTeam
         Dim lUpdated As Boolean = False
 
-        Dim fEditPlayer As New fSSEditPlayer
-        With fEditPlayer
+        Dim oEditForm As New fSSEditPlayer
+        With oEditForm
             .Text = "SuperSnooper - Edit Player"
             For Each team In cboTeam.Items
                 .cboTeam.Items.Add(team)
@@ -213,8 +213,8 @@ Partial Public Class fSuperSnooper
 
         ' The dialog sets its Tag to "OK" on confirm. Any other value leaves the player object and
         ' database untouched.
-        If fEditPlayer.Tag = "OK" Then
-            With fEditPlayer
+        If oEditForm.Tag = "OK" Then
+            With oEditForm
                 ' Last-updated and last-seen values are four-digit season+session codes, e.g.
                 ' season 7, session 3 gives "0703". Any value shorter than four characters or not
                 ' numeric falls back to the current code.
@@ -254,7 +254,7 @@ Partial Public Class fSuperSnooper
             If lUpdated Then
                 ' The player's original area is reloaded first, so his card disappears there or
                 ' shows the new details.
-                Select Case sArea
+                Select Case sOldArea
                     Case "GK"
                         GKs.Clear()
                         With cboTeam
@@ -282,7 +282,7 @@ Partial Public Class fSuperSnooper
                 End Select
                 ' When the area changed, the new area is reloaded too. It is only redrawn if it
                 ' holds any players.
-                If player.sArea <> sArea Then
+                If player.sArea <> sOldArea Then
                     Select Case player.sArea
                         Case "GK"
                             GKs.Clear()
@@ -327,7 +327,7 @@ Partial Public Class fSuperSnooper
         ' Because of Option Compare Text, the name comparisons below ignore case. The first card
         ' with this name wins, searching GK, DF, MF, then FW. The player is found by name because
         ' his ID may differ after the reload.
-        Dim sName As String = fEditPlayer.txtPlayerName.Text.PadRight(15)
+        Dim sName As String = oEditForm.txtPlayerName.Text.PadRight(15)
 
         'Re-set the selected player
         For Each player In GKs
@@ -367,7 +367,7 @@ Partial Public Class fSuperSnooper
 
         ' A cancelled dialog or a failed update changed nothing, so it records no event.
         If lUpdated Then
-            With fEditPlayer
+            With oEditForm
                 ' Example: age 24, level 10, type MF, a category other than "---", and starred gives
                 ' "Player manually edited 24/10 MF <category> STAR". When the category is "---", the
                 ' type is left out.
@@ -378,9 +378,9 @@ Partial Public Class fSuperSnooper
                 Me.lstEvents.Items.Insert(0, Format(iSeasonNo, "00") & Format(iSessionNo, "00") & " - " & sDetail & vbTab)
             End With
         End If
-        fEditPlayer.Close()
-        fEditPlayer.Dispose()
-        fEditPlayer = Nothing
+        oEditForm.Close()
+        oEditForm.Dispose()
+        oEditForm = Nothing
     End Sub
 
 End Class

@@ -1,7 +1,3 @@
-Imports ShowMatch2.LeagueSeason
-Imports ShowMatch2.LocalStore
-Imports ShowMatch2.World
-
 Partial Public Class fSuperSnooper
     Inherits System.Windows.Forms.Form
 
